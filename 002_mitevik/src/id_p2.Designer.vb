@@ -1,0 +1,95 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class id_p2
+    Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
+    'Windows フォーム デザイナーを使用して変更できます。  
+    'コード エディターを使って変更しないでください。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.CmdC = New System.Windows.Forms.Button()
+        Me.CmdU = New System.Windows.Forms.Button()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.TX1 = New System.Windows.Forms.TextBox()
+        Me.SuspendLayout()
+        '
+        'CmdC
+        '
+        Me.CmdC.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdC.Location = New System.Drawing.Point(20, 46)
+        Me.CmdC.Name = "CmdC"
+        Me.CmdC.Size = New System.Drawing.Size(88, 24)
+        Me.CmdC.TabIndex = 54
+        Me.CmdC.Text = "キャンセル"
+        Me.CmdC.UseVisualStyleBackColor = True
+        '
+        'CmdU
+        '
+        Me.CmdU.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CmdU.Location = New System.Drawing.Point(187, 46)
+        Me.CmdU.Name = "CmdU"
+        Me.CmdU.Size = New System.Drawing.Size(88, 24)
+        Me.CmdU.TabIndex = 53
+        Me.CmdU.Text = "ＯＫ"
+        Me.CmdU.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.Label1.Location = New System.Drawing.Point(18, 14)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(52, 12)
+        Me.Label1.TabIndex = 52
+        Me.Label1.Text = "パスワード"
+        '
+        'TX1
+        '
+        Me.TX1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TX1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TX1.Location = New System.Drawing.Point(101, 11)
+        Me.TX1.Name = "TX1"
+        Me.TX1.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.TX1.Size = New System.Drawing.Size(174, 19)
+        Me.TX1.TabIndex = 51
+        '
+        'id_p2
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(292, 81)
+        Me.Controls.Add(Me.CmdC)
+        Me.Controls.Add(Me.CmdU)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.TX1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "id_p2"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "使用者ロックの解除"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents CmdC As Button
+    Friend WithEvents CmdU As Button
+    Friend WithEvents Label1 As Label
+    Friend WithEvents TX1 As TextBox
+End Class
