@@ -89,7 +89,7 @@ L0:
         If e.Button = MouseButtons.Left Then
             HyoImg = PicAA(i).Image
             HyoImgNo = i
-            gazouh.ShowDialog()
+            ImageViewForm.ShowDialog()
         End If
 
     End Sub
@@ -103,7 +103,7 @@ L0:
             HyoImg = PicBB(i).Image
             ' Marker images are numbered 16 to 31 so one number covers both sets; PXC3 gives 19.
             HyoImgNo = i + 16
-            gazouh.ShowDialog()
+            ImageViewForm.ShowDialog()
         End If
 
     End Sub
