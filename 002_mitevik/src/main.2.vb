@@ -718,7 +718,7 @@ ErrHnd:
 
         ' manpu.png must sit next to the executable, because Image.FromFile throws when it is
         ' missing.
-        PCX2.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\manpu.png")
+        PCX2.Image = Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "manpu.png"))
 
 
         XX = XXchg(TalkXX)

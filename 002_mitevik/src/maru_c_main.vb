@@ -356,8 +356,8 @@ ER:
 
         For cnt = 0 To 15
             ' Right("00" & n, 2) zero-pads indexes 0..15 to p01 through p16 and m01 through m16.
-            PFNM(cnt) = My.Application.Info.DirectoryPath & "\data\p" & Right("00" & CStr(cnt + 1), 2) & ".png"
-            MFNM(cnt) = My.Application.Info.DirectoryPath & "\data\m" & Right("00" & CStr(cnt + 1), 2) & ".png"
+            PFNM(cnt) = IO.Path.Combine(My.Application.Info.DirectoryPath, "data", "p" & Right("00" & CStr(cnt + 1), 2) & ".png")
+            MFNM(cnt) = IO.Path.Combine(My.Application.Info.DirectoryPath, "data", "m" & Right("00" & CStr(cnt + 1), 2) & ".png")
         Next
 
         For cnt = 0 To 15
@@ -701,8 +701,8 @@ ER:
         shortcut.Save()
 
         ' Releases the COM objects now rather than leaving them for garbage collection.
-        System.Runtime.InteropServices.Marshal.FinalReleaseComObject(shortcut)
-        System.Runtime.InteropServices.Marshal.FinalReleaseComObject(sh)
+        If System.Runtime.InteropServices.Marshal.IsComObject(shortcut) Then System.Runtime.InteropServices.Marshal.FinalReleaseComObject(shortcut)
+        If System.Runtime.InteropServices.Marshal.IsComObject(sh) Then System.Runtime.InteropServices.Marshal.FinalReleaseComObject(sh)
 
         cnt = MsgBox("ほにまる(操り)のショートカットアイコンをデスクトップに作成しました。", MsgBoxStyle.Information, "処理")
         Exit Sub

@@ -90,7 +90,7 @@ Module voicedo
         Sob.Speak(D1)
         ' Releasing the COM object right away keeps the speech engine from being held until
         ' garbage collection.
-        Runtime.InteropServices.Marshal.ReleaseComObject(Sob)
+        If Runtime.InteropServices.Marshal.IsComObject(Sob) Then Runtime.InteropServices.Marshal.ReleaseComObject(Sob)
         Sob = Nothing
     End Sub
     '確認方法

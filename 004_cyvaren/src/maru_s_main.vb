@@ -273,9 +273,9 @@ ERROR_RTN:
         'ショートカットを作成する
         lnk.Save()
         'あとかたずけ
-        System.Runtime.InteropServices.Marshal.FinalReleaseComObject(lnk)
+        If System.Runtime.InteropServices.Marshal.IsComObject(lnk) Then System.Runtime.InteropServices.Marshal.FinalReleaseComObject(lnk)
         ' Releases the COM objects at once instead of waiting for garbage collection.
-        System.Runtime.InteropServices.Marshal.FinalReleaseComObject(wsh)
+        If System.Runtime.InteropServices.Marshal.IsComObject(wsh) Then System.Runtime.InteropServices.Marshal.FinalReleaseComObject(wsh)
         ermes = MsgBox("ほにまる(操られ)のショートカットアイコンをデスクトップに作成しました。", vbInformation + vbOKOnly, "処理結果")
 
     End Sub

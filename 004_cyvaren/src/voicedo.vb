@@ -80,7 +80,7 @@ Module voicedo
         SAPISpVoice.rate = N2
         SAPISpVoice.Speak(D1)
         ' Speak returns only after speaking ends, so the object can be released here.
-        Marshal.ReleaseComObject(SAPISpVoice)
+        If Marshal.IsComObject(SAPISpVoice) Then Marshal.ReleaseComObject(SAPISpVoice)
         SAPISpVoice = Nothing
     End Sub
 
