@@ -177,11 +177,11 @@ Partial Public Class main
                     LBH2.ForeColor = fontDlg.Color
                     LBH2.Font = New Font(L2.Font.FontFamily, kak, L2.Font.Style)
                     ' mitevik_client.exe  対応
-                    TalkFontName = fontDlg.Font.Name
-                    TalkFontSize = CShort(fontDlg.Font.Size)
-                    TalkFontCol = ColorTranslator.ToOle(fontDlg.Color)
-                    If fontDlg.Font.Italic = True Then TalkFontItalic = CByte(1) Else TalkFontItalic = CByte(0)      ' 斜体
-                    If fontDlg.Font.Bold = True Then TalkFontBold = CByte(1) Else TalkFontBold = CByte(0)            '太字
+                    KaoFontName = fontDlg.Font.Name
+                    KaoFontSize = CShort(fontDlg.Font.Size)
+                    KaoFontCol = ColorTranslator.ToOle(fontDlg.Color)
+                    If fontDlg.Font.Italic = True Then KaoFontItalic = CByte(1) Else KaoFontItalic = CByte(0)      ' 斜体
+                    If fontDlg.Font.Bold = True Then KaoFontBold = CByte(1) Else KaoFontBold = CByte(0)            '太字
                     Dim wkb As Boolean = CmdSousin(140)          '文字、色、文字サイズ　などチェンジ
                 End If
             End Using
@@ -479,7 +479,7 @@ Partial Public Class main
         If ManTMCnt >= ManTM Then
             ' Image.FromFile keeps the file open until the image is disposed, and a fresh image is
             ' loaded each time this runs.
-            PCX2.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\manpu.png")
+            PCX2.Image = System.Drawing.Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "manpu.png"))
             TM4.Enabled = False
             ManTMCnt = 0
         End If
@@ -699,13 +699,13 @@ Partial Public Class main
     '------------------------------------------------------------------------
     Private Sub BTX2_Click(sender As Object, e As EventArgs) Handles BTX2.Click
         If ManHyoFlg = True Then
-            PCX2.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\manpudis.png")
+            PCX2.Image = System.Drawing.Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "manpudis.png"))
             stmsg = "漫符非表示"
             Dim wkb As Boolean = CmdSousin(62)
             BTX2.Text = "漫符表示"
             ManHyoFlg = False
         Else
-            PCX2.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\manpu.png")
+            PCX2.Image = System.Drawing.Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "manpu.png"))
             ' If BBexist(ManNo) is false, the default manpu.png stays and nothing is sent, but the
             ' button text and ManHyoFlg still switch to the shown state.
             If BBexist(ManNo) Then
@@ -732,7 +732,7 @@ Partial Public Class main
     '------------------------------------------------------------------------
     Private Sub BTX1_Click(sender As Object, e As EventArgs) Handles BTX1.Click
         If ChaHyoFlg = True Then      ' 表示中 なら
-            PCX1.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\chadis.png")
+            PCX1.Image = System.Drawing.Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "chadis.png"))
             Dim wkb As Boolean = CmdSousin(32)
             stmsg = "キャラ非表示"    ' S
             BTX1.Text = "キャラ表示"

@@ -76,7 +76,7 @@ Public Class voice_on
             'Timer無効
             TM1.Enabled = False
             'レコード設定
-            RokuonFL = True
+            RokuonFL = False
             LB3.Text = "待機中"
             CmdC.Enabled = True
 
@@ -205,7 +205,7 @@ ERRPROC:
 
         ' The volume is scaled by 100, so 0.8 gives 80.
         stmp = CType((100 * maru_c_main.SndVol2), Short)
-        voicedo.VoiceWavGo(maru_c_main.VoiceFLName, stmp, 0)
+        voicedo.VoiceWavGo(PathSaveWaveFile, stmp, 0)
 
     End Sub
 

@@ -20,16 +20,16 @@ Public Class KaoForm
         End If
         '顔文字書体指定
         Me.KaoLabel.ForeColor = System.Drawing.ColorTranslator.FromWin32(KaoFontCol)
-        If KaoFontItalic = 1 And KaoFontItalic = 1 Then
+        If KaoFontBold = 1 And KaoFontItalic = 1 Then
             Me.KaoLabel.Font = New Font(KaoFontName, KaoFontSize, FontStyle.Bold Or FontStyle.Italic)
         End If
-        If KaoFontItalic = 1 And KaoFontItalic = 0 Then
+        If KaoFontBold = 1 And KaoFontItalic = 0 Then
             Me.KaoLabel.Font = New Font(KaoFontName, KaoFontSize, FontStyle.Bold)
         End If
-        If KaoFontItalic = 0 And KaoFontItalic = 1 Then
+        If KaoFontBold = 0 And KaoFontItalic = 1 Then
             Me.KaoLabel.Font = New Font(KaoFontName, KaoFontSize, FontStyle.Italic)
         End If
-        If KaoFontItalic = 0 And KaoFontItalic = 0 Then
+        If KaoFontBold = 0 And KaoFontItalic = 0 Then
             Me.KaoLabel.Font = New Font(KaoFontName, KaoFontSize)
         End If
         '内容指定

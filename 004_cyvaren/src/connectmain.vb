@@ -213,6 +213,7 @@ Module connectmain
                 PFDataX = ds2.Tables(0).Rows(II).Item("gdata")
                 PPKAK(II) = ds2.Tables(0).Rows(II).Item("gtype").ToString()
                 Dim W1 As Boolean = s_SetPicFromDB1(PFDataX, II)  'ＧＤＩＣデーター
+                W1 = GazouDataSave1(PFDataX, PPKAK(II), II)  'c##.(gtype) をDLDataRead用に保存
             End If
         Next
 
@@ -223,6 +224,7 @@ Module connectmain
                 PFDataX = ds2.Tables(0).Rows(II).Item("gdata")
                 MPKAK(II - 16) = ds2.Tables(0).Rows(II).Item("gtype").ToString()
                 Dim W1 As Boolean = s_SetPicFromDB2(PFDataX, II - 16)  'ＧＭＩＣデーター
+                W1 = GazouDataSave2(PFDataX, MPKAK(II - 16), II - 16)  'm##.(gtype) をDLDataRead用に保存
             End If
         Next
         For II = 32 To 47

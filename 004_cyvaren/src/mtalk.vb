@@ -11,10 +11,10 @@ Public Class mtalk
     Private Sub mtalk_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         LBTALK.ForeColor = ColorTranslator.FromWin32(TalkFontCol)
-        If TalkFontItalic = 1 And TalkFontItalic = 1 Then LBTALK.Font = New Font(TalkFontName, CSng(TalkFontSize), FontStyle.Bold Or FontStyle.Italic)
-        If TalkFontItalic = 1 And TalkFontItalic = 0 Then LBTALK.Font = New Font(TalkFontName, CSng(TalkFontSize), FontStyle.Bold)
-        If TalkFontItalic = 0 And TalkFontItalic = 1 Then LBTALK.Font = New Font(TalkFontName, CSng(TalkFontSize), FontStyle.Italic)
-        If TalkFontItalic = 0 And TalkFontItalic = 0 Then LBTALK.Font = New Font(TalkFontName, CSng(TalkFontSize))
+        If TalkFontBold = 1 And TalkFontItalic = 1 Then LBTALK.Font = New Font(TalkFontName, CSng(TalkFontSize), FontStyle.Bold Or FontStyle.Italic)
+        If TalkFontBold = 1 And TalkFontItalic = 0 Then LBTALK.Font = New Font(TalkFontName, CSng(TalkFontSize), FontStyle.Bold)
+        If TalkFontBold = 0 And TalkFontItalic = 1 Then LBTALK.Font = New Font(TalkFontName, CSng(TalkFontSize), FontStyle.Italic)
+        If TalkFontBold = 0 And TalkFontItalic = 0 Then LBTALK.Font = New Font(TalkFontName, CSng(TalkFontSize))
         LBTALK.Text = TalkT
         ' Refresh and DoEvents let the auto-sized label settle before the window is sized from it.
         LBTALK.Refresh()

@@ -1,0 +1,12 @@
+#!/usr/bin/env bash
+# Builds everything and runs the tests (NUnit 3 under Mono, in a virtual X display when there is none).
+set -euo pipefail
+cd "$(dirname "$0")"
+./build.sh
+export MONO_IOMAP=all
+runner=~/.nuget/packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe
+x=(); [ -n "${DISPLAY:-}" ] || x=(xvfb-run -a -s "-screen 0 1280x1024x24")
+rc=0
+"${x[@]}" mono "$runner" tests/bin/tests.exe --inprocess --workers=0 --noresult "$@" | tee /tmp/honitest.log || rc=$?
+sed -n 's/.*Test Count: [0-9]*, Passed: \([0-9]*\), Failed: \([0-9]*\).*/\1 passed, \2 failed/p' /tmp/honitest.log
+exit $rc
