@@ -663,7 +663,9 @@ Partial Public Class main
     '--------------------------------------------------------
     Private Sub main_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         If VoiceDoFlg = True Then voicedo.VoiceWavClose()      ' wave out close
-        Dispose()
+        ' Disposed once ShowDialog has ended: main_Load closes the form when the display is not ready,
+        ' and a form disposed inside ShowDialog makes it throw (Mono).
+        BeginInvoke(New MethodInvoker(AddressOf Dispose))
     End Sub
 
     Private Sub PCX1_DragEnter(sender As Object, e As DragEventArgs) Handles PCX1.DragEnter
