@@ -55,6 +55,10 @@ Public Class Setup
     <OneTimeTearDown>
     Public Sub [Stop]()
         If server IsNot Nothing AndAlso Not server.HasExited Then server.Kill()
+        Try
+            Directory.Delete(Work, True)
+        Catch ex As IOException
+        End Try
     End Sub
 End Class
 
