@@ -5,6 +5,8 @@ Imports System.Reflection
 ''' process: tests.exe UPDATER FOLDER opens that updater's form from FOLDER, ticks 実行ロック and
 ''' clicks 実行, printing each message box it answers. It runs in a domain of its own, where the
 ''' updater (and not tests.exe) is the program whose folder My.Application names, as in NUnit.
+''' The program that the updater starts prints when its menu is shown (Mono's trace of the Shown
+''' handlers), so that a test can see it come up.
 ''' </summary>
 Public Module Driver
     Public Function Main(args As String()) As Integer
@@ -23,9 +25,7 @@ Public Module Driver
         form.Show()
         Application.DoEvents()
         CType(form.Controls.Find("CK1", True)(0), CheckBox).Checked = True
-        ' The program that the updater starts at the end gets no display, so it stops before it
-        ' can claim a trial ID on the test server.
-        Environment.SetEnvironmentVariable("DISPLAY", Nothing)
+        Environment.SetEnvironmentVariable("MONO_ENV_OPTIONS", "--trace=M:mitevik.cmenu:cmenu_Shown,M:cyvaren.smenu:smenu_Shown")
         CType(form.Controls.Find("CmdU", True)(0), Button).PerformClick()
     End Sub
 End Module

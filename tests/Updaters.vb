@@ -8,12 +8,30 @@ Public Class Updaters
         Return f
     End Function
 
+    ''' <summary>Runs 実行 in folder (Driver) and waits for the program that it starts, if any, to show its menu.</summary>
     Private Shared Function Child(updater As String, folder As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("mono", """" & GetType(Driver).Assembly.Location & """ " & updater & " """ & folder & """") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim out As New Text.StringBuilder
+        Dim p As New Process With {.StartInfo = New ProcessStartInfo("mono", """" & GetType(Driver).Assembly.Location & """ " & updater & " """ & folder & """") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}}
+        AddHandler p.OutputDataReceived, Sub(s, e)
+                                             SyncLock out
+                                                 out.AppendLine(e.Data)
+                                             End SyncLock
+                                         End Sub
+        p.Start()
+        p.BeginOutputReadLine()
         p.WaitForExit(60000)
+        Dim waited = Stopwatch.StartNew()
+        Do While waited.ElapsedMilliseconds < 30000
+            SyncLock out
+                If Not out.ToString().Contains("バージョンアップは終了しました。") OrElse out.ToString().Contains("ENTER: mitevik.cmenu:cmenu_Shown") OrElse out.ToString().Contains("ENTER: cyvaren.smenu:smenu_Shown") Then Exit Do
+            End SyncLock
+            Threading.Thread.Sleep(200)
+        Loop
         Process.Start("pkill", "-f """ & folder & """").WaitForExit()
-        Return p.StandardOutput.ReadToEnd()
+        SyncLock out
+            Return out.ToString()
+        End SyncLock
     End Function
 
     <TestCase("marucvup", "Ver 1.08  (23/12/14) へアップデートします")>
@@ -24,9 +42,9 @@ Public Class Updaters
         End Using
     End Sub
 
-    <TestCase("marucvup", "mitevik", "1", "honicdoc.pdf", "honicbk.exe")>
-    <TestCase("marusvup", "cyvaren", "2", "honisdoc.pdf", "honisbk.exe")>
-    Public Sub UploadThenUpdate(updater As String, program As String, n As String, doc As String, backup As String)
+    <TestCase("marucvup", "mitevik", "1", "honicdoc.pdf", "honicbk.exe", "mitevik.cmenu:cmenu_Shown")>
+    <TestCase("marusvup", "cyvaren", "2", "honisdoc.pdf", "honisbk.exe", "cyvaren.smenu:smenu_Shown")>
+    Public Sub UploadThenUpdate(updater As String, program As String, n As String, doc As String, backup As String, menu As String)
         Dim exe = File.ReadAllBytes(Path.Combine(Setup.Folder(program), program & ".exe"))
         Dim help = File.ReadAllBytes(Path.Combine(Setup.Folder(program), doc))
         Using f = Open(updater)
@@ -36,7 +54,9 @@ Public Class Updaters
         Assert.That(Db.Value("giveid", "SELECT dlsystem" & n & " FROM usersystem"), [Is].EqualTo(exe))
         Assert.That(Db.Value("giveid", "SELECT helpdoc" & n & " FROM usersystem"), [Is].EqualTo(help))
 
-        ' 実行 in a copy of the folder that holds an older build of the program.
+        ' 実行 in a copy of the folder that holds an older build of the program. The mitevik that
+        ' it starts finds the ID bound to this machine, so it claims none.
+        If program = "mitevik" Then Mv.Kankyou(Mv.Bound())
         Dim copy = Path.Combine(Setup.Work, "update-" & program)
         My.Computer.FileSystem.CopyDirectory(Setup.Folder(program), copy, True)
         File.WriteAllText(Path.Combine(copy, program & ".exe"), "older build")
@@ -46,5 +66,28 @@ Public Class Updaters
         Assert.That(File.ReadAllText(Path.Combine(copy, backup)), [Is].EqualTo("older build"))
         Assert.That(File.ReadAllBytes(Path.Combine(copy, program & ".exe")), [Is].EqualTo(exe))
         Assert.That(File.ReadAllBytes(Path.Combine(copy, doc)), [Is].EqualTo(help))
+        Assert.That(out, Does.Contain("ENTER: " & menu), "the updated program shows its menu")
+    End Sub
+
+    <TestCase("marucvup", "mitevik", "honicdoc.pdf", "honicbk.exe")>
+    <TestCase("marusvup", "cyvaren", "honisdoc.pdf", "honisbk.exe")>
+    Public Sub NoUsersystemRowLeavesTheFolderAsItWas(updater As String, program As String, doc As String, backup As String)
+        Dim folder = Path.Combine(Setup.Work, "norow-" & program)
+        My.Computer.FileSystem.CopyDirectory(Setup.Folder(program), folder, True)
+        File.WriteAllText(Path.Combine(folder, program & ".exe"), "installed build")
+        File.WriteAllText(Path.Combine(folder, backup), "earlier backup")
+        File.WriteAllText(Path.Combine(folder, doc), "installed help")
+        Dim row = Db.Query("giveid", "SELECT * FROM usersystem").Rows(0)
+        Dim out As String
+        Try
+            Db.Query("giveid", "DELETE FROM usersystem")
+            out = Child(updater, folder)
+        Finally
+            Dim names = row.Table.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToList()
+            Db.Query("giveid", "INSERT INTO usersystem (" & String.Join(",", names) & ") VALUES (@" & String.Join(",@", names) & ")",
+                     names.SelectMany(Function(c) {"@" & c, row(c)}).ToArray())
+        End Try
+        Assert.That(out, Does.Contain("MSGBOX エラー|通信ERRまたはIDの不正").And.Not.Contain("バージョンアップは終了しました。"))
+        Assert.That({program & ".exe", backup, doc}.Select(Function(f) File.ReadAllText(Path.Combine(folder, f))), [Is].EqualTo({"installed build", "earlier backup", "installed help"}))
     End Sub
 End Class

@@ -24,7 +24,7 @@ Public Class maruv
     Private Sub CmdU_Click(sender As Object, e As EventArgs) Handles CmdU.Click
         Dim msg As Boolean
         Dim effile As String
-        effile = My.Application.Info.DirectoryPath + "\cyvaren.exe"
+        effile = IO.Path.Combine(My.Application.Info.DirectoryPath, "cyvaren.exe")
         msg = DnLoad_sys()
         msg = DnLoad_doc()
         If msg Then

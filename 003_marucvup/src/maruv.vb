@@ -26,7 +26,7 @@ Public Class maruv
         Dim myPath As String
         Dim flgBool As Boolean
 
-        myPath = My.Application.Info.DirectoryPath & "\mitevik.exe"
+        myPath = IO.Path.Combine(My.Application.Info.DirectoryPath, "mitevik.exe")
         flgBool = DnLoad_sys()
         flgBool = DnLoad_doc()
 
@@ -219,6 +219,7 @@ Label1:
         If dbDataSet.Tables(0).Rows.Count < 1 Then
             ' 通信ERR又は番号が一致しない=0
             Retx = MsgBox("通信ERRまたはIDの不正", vbOKOnly + vbInformation, "エラー")
+            Exit Function
 
         Else
             '１件目
@@ -295,6 +296,7 @@ Label1:
         If dbDataSet.Tables(0).Rows.Count < 1 Then
             ' 通信ERR又は番号が一致しない=0
             Retx = MsgBox("通信ERRまたはIDの不正", vbOKOnly + vbInformation, "エラー")
+            Exit Function
 
         Else
             '１件目
