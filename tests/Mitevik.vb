@@ -237,13 +237,15 @@ Public Class MitevikMenu
     <TestCase("MN220", 17, "漫符設定")>
     Public Sub CharacterAndMarkPictures(item As String, line As Integer, title As String)
         Dim png = Path.Combine(Setup.Work, item & ".png")
-        Using b As New Bitmap(8, 8)
+        Using b As New Bitmap(40, 30)
             b.Save(png, Imaging.ImageFormat.Png)
         End Using
         Dim shown = ""
+        Dim size = ""
         Dim pictures = Dlg(Sub(d)
             shown = d.Text
             Raise(d.Controls("PIC0"), "OnMouseClick", Mouse())
+            size = d.Controls.Find("LB13", True)(0).Text & "|" & d.Controls.Find("LB14", True)(0).Text
             Raise(d.Controls("PIC2"), "OnMouseClick", Mouse(MouseButtons.Right))
             CType(d, mitevik.chara_set).CmdClr1.PerformClick()
             CType(d, mitevik.chara_set).CmdUpd.PerformClick()
@@ -251,7 +253,7 @@ Public Class MitevikMenu
         Using f As mitevik.cmenu = Ready(pictures, PickFile(png), DialogResult.Yes, DialogResult.Yes)
             Call If(item = "MN210", f.MN210, f.MN220).PerformClick()
         End Using
-        Assert.That(shown, [Is].EqualTo(title))
+        Assert.That({shown, size}, [Is].EqualTo({title, "横 : 40 dot|縦 : 30 dot"}))
         ' Slot 1 takes the file chosen, slot 2 keeps its picture, slot 3 is cleared.
         Assert.That({Honi(line), Honi(line + 1), Honi(line + 2)}, [Is].EqualTo({png, Path.Combine(Dir("data"), If(line = 1, "p02.png", "m02.png")), ""}))
         Assert.That(Ui.Messages, [Is].EqualTo({"確認|NO-3の画像をクリアしますか？", "確認|設定を登録しますか？", "画像|登録しました！"}))

@@ -80,19 +80,30 @@ Public Class MitevikControl
             Assert.That(CInt(rows(i)(p & "yy")) - CInt(rows(i - 1)(p & "yy")), [Is].InRange(54, 60), p)
         Next
     End Sub
+    ''' <summary>Turns the wheel one notch up with the pointer over c, through the X server as a mouse does.</summary>
+    Private Shared Sub WheelUp(c As Control)
+        Dim p = c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2))
+        Using x = Process.Start("xdotool", "mousemove " & p.X & " " & p.Y & " click 4")
+            Do Until x.HasExited
+                Application.DoEvents()
+            Loop
+        End Using
+        Wait(300)
+    End Sub
+
     <Test>
     Public Sub WheelsZoomThePieces()
         Screen(Sub(d)
             Dim m As mitevik.main = d
             For Each c In {m.PCX1, m.PCX2, m.LBH1, m.LBH2}
-                Raise(c, "OnMouseWheel", Mouse(delta:=If(c Is m.LBH1, -120, 120)))
+                WheelUp(c)
                 Sent()
             Next
         End Sub)
         Assert.That(Col("cmdno"), [Is].EqualTo({20, 50, 90, 140}))
-        ' 5 % up from the character's 300 dots, 4 % up for the mark, 4 points down and up for the fonts.
+        ' 5 % up from the character's 300 dots, 4 % up for the mark, 4 points up for the fonts.
         Assert.That({Col("chazoom")(0), Col("chaww")(0), Col("chahh")(0), Col("manzoom")(1)}, [Is].EqualTo({105, 315, 315, 104}))
-        Assert.That({Col("talkfontsize")(2), Col("kaofontsize")(3)}, [Is].EqualTo({CInt(rows(0)("talkfontsize")) - 4, CInt(rows(0)("kaofontsize")) + 4}))
+        Assert.That({Col("talkfontsize")(2), Col("kaofontsize")(3)}, [Is].EqualTo({CInt(rows(0)("talkfontsize")) + 4, CInt(rows(0)("kaofontsize")) + 4}))
     End Sub
 
     <Test>

@@ -53,9 +53,10 @@ Public Class chara_set
         End If
         LB11.Text = "ファイル名 : " & UseFNM(Gindex)
         LB12.Text = "ファイルサイズ : " & Format(FileLen(UseFNM(Gindex)), "#,###") & " Byte"
-        ' PIC99 is hidden and uses AutoSize, so loading the image resizes it; its Width and Height
-        ' are then shown as the image size.
+        ' PIC99 is hidden and uses AutoSize; Mono does not resize a hidden AutoSize box, so its size
+        ' is set to the image's preferred size, and its Width and Height are shown as the image size.
         PIC99.Image = Image.FromFile(UseFNM(Gindex))
+        PIC99.Size = PIC99.PreferredSize
         LB13.Text = "横 : " & CStr(PIC99.Width) & " dot"
         LB14.Text = "縦 : " & CStr(PIC99.Height) & " dot"
         Dim ImgW As Long = PIC99.Width

@@ -248,6 +248,19 @@ Partial Public Class main
 
     End Sub
     '------------------------------------------------------------------------------
+    '                       ホイール　ポインタの下へ
+    '------------------------------------------------------------------------------
+    Private Sub main_MouseWheel(sender As Object, e As MouseEventArgs) Handles Me.MouseWheel
+        ' Mono gives the wheel to the form and its focused control, never to the picture or label
+        ' under the pointer as Windows does, so the form hands it on to that one here.
+        If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
+        Dim c As Control = GetChildAtPoint(PointToClient(MousePosition), GetChildAtPointSkip.Invisible)
+        If c Is PCX1 Then PCX1_MouseWheel(c, e)
+        If c Is PCX2 Then PCX2_MouseWheel(c, e)
+        If c Is LBH1 Then LBH1_MouseWheel(c, e)
+        If c Is LBH2 Then LBH2_MouseWheel(c, e)
+    End Sub
+    '------------------------------------------------------------------------------
     '                       吹き出し文字　大きさ　変更
     '------------------------------------------------------------------------------
     Private Sub LBH1_MouseWheel(sender As Object, e As MouseEventArgs) Handles LBH1.MouseWheel
