@@ -264,6 +264,20 @@ Public Class CyvarenMenu
     End Sub
 
     <Test>
+    Public Sub ResetEndsTheProgram()
+        Dim folder = Path.Combine(Setup.Work, "reset-cyvaren")
+        My.Computer.FileSystem.CopyDirectory(Setup.Folder("cyvaren"), folder, True)
+        File.Copy(Path.Combine(Setup.Root, "out", "cyvaren", "KANKYOU.REC"), Path.Combine(folder, "KANKYOU.REC"), True)
+        Using p = Process.Start(New ProcessStartInfo("mono", """" & GetType(Driver).Assembly.Location & """ cyvaren """ & folder & """") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim ended = p.WaitForExit(60000)
+            If Not ended Then p.Kill()
+            Assert.That(p.StandardOutput.ReadToEnd(), Does.Contain("MSGBOX 処理結果|設定を出荷時に戻しました。").And.Contain("message loop returned"))
+            Assert.That(ended, [Is].True, "the process ended")
+        End Using
+    End Sub
+
+    <Test>
     Public Sub OperationSavesTheIntervalAndTheReleaseKey()
         Cyv.Kankyou()
         Dim interval As String = Nothing

@@ -12,7 +12,7 @@ Public Module Driver
     Public Function Main(args As String()) As Integer
         Dim domain = AppDomain.CreateDomain("updater")
         domain.SetData("args", args)
-        domain.DoCallBack(AddressOf Run)
+        domain.DoCallBack(If(args(0) = "cyvaren", New CrossAppDomainDelegate(AddressOf Reset), AddressOf Run))
         Return 3
     End Function
 
@@ -27,5 +27,34 @@ Public Module Driver
         CType(form.Controls.Find("CK1", True)(0), CheckBox).Checked = True
         Environment.SetEnvironmentVariable("MONO_ENV_OPTIONS", "--trace=M:mitevik.cmenu:cmenu_Shown,M:cyvaren.smenu:smenu_Shown")
         CType(form.Controls.Find("CmdU", True)(0), Button).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' tests.exe cyvaren FOLDER starts cyvaren as its exe does (its application framework and message
+    ''' loop), runs 環境 > 初期化 with 実行ロック ticked and Yes, and prints when the message loop returns.
+    ''' </summary>
+    Private Sub Reset()
+        Dim args = CType(AppDomain.CurrentDomain.GetData("args"), String())
+        Dim program = Assembly.LoadFrom(Path.Combine(args(1), "cyvaren.exe"))
+        ' Its resources ask for System.Resources.Extensions 4.0.0.0, which its .config redirects to the one beside it.
+        AddHandler AppDomain.CurrentDomain.AssemblyResolve, Function(s, e)
+                                                                Dim f = Path.Combine(args(1), New AssemblyName(e.Name).Name & ".dll")
+                                                                Return If(File.Exists(f), Assembly.LoadFrom(f), Nothing)
+                                                            End Function
+        Ui.Echo = True
+        Ui.Answer(DialogResult.OK, New Action(Of Form)(Sub(d)
+                                                           CType(d.Controls("CK1"), CheckBox).Checked = True
+                                                           CType(d.Controls("CmdU"), Button).PerformClick()
+                                                       End Sub), DialogResult.Yes, DialogResult.OK, DialogResult.Yes)
+        Dim t As New Windows.Forms.Timer With {.Interval = 500}
+        AddHandler t.Tick, Sub()
+                               If Application.OpenForms.Count <> 1 OrElse Not Application.OpenForms(0).Visible Then Return
+                               t.Stop()
+                               Dim menu = CType(Application.OpenForms(0).Controls("MenuStrip1"), MenuStrip).Items("EnvironmentMenu")
+                               CType(menu, ToolStripMenuItem).DropDownItems("ResetItem").PerformClick()
+                           End Sub
+        t.Start()
+        program.EntryPoint.Invoke(Nothing, {New String() {}})
+        Console.WriteLine("message loop returned")
     End Sub
 End Module

@@ -14,7 +14,9 @@ Public Class init_set
     End Sub
 
     Private Sub init_set_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
-        Dispose()
+        ' Disposed once ShowDialog has ended: under Mono a dialog disposed here, after CmdU's
+        ' Application.Exit, leaves the application's message loop running with no window.
+        BeginInvoke(New MethodInvoker(AddressOf Dispose))
     End Sub
 
     ''' <summary>
