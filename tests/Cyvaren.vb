@@ -43,12 +43,12 @@ Public NotInheritable Class Cyv
         End Using
     End Function
 
-    ''' <summary>A tenth of a second of 8 kHz 8-bit mono silence.</summary>
+    ''' <summary>A second of an 8 kHz 8-bit mono sawtooth (Mono's player plays only whole periods, of an eighth of a second).</summary>
     Public Shared Function Wav() As Byte()
         Using s As New MemoryStream, w As New BinaryWriter(s)
-            w.Write("RIFF".ToCharArray()) : w.Write(36 + 800) : w.Write("WAVEfmt ".ToCharArray()) : w.Write(16)
+            w.Write("RIFF".ToCharArray()) : w.Write(36 + 8000) : w.Write("WAVEfmt ".ToCharArray()) : w.Write(16)
             w.Write(CShort(1)) : w.Write(CShort(1)) : w.Write(8000) : w.Write(8000) : w.Write(CShort(1)) : w.Write(CShort(8))
-            w.Write("data".ToCharArray()) : w.Write(800) : w.Write(Enumerable.Repeat(CByte(128), 800).ToArray())
+            w.Write("data".ToCharArray()) : w.Write(8000) : w.Write(Enumerable.Range(0, 8000).Select(Function(i) CByte(i Mod 256)).ToArray())
             w.Flush()
             Return s.ToArray()
         End Using
@@ -343,10 +343,17 @@ Public Class CyvarenMenu
                         Cyv.Raise(d.PIC1, Cyv.LeftClick())
                         cyvaren.My.MyProject.Forms.ImageViewForm = Nothing   ' a new default instance for the next click
                         Cyv.Raise(d.PXC0, Cyv.LeftClick())
-                        Cyv.Raise(d.TXT0, Cyv.LeftClick())   ' plays voice00.wav
-                        ' Stopped once playing: Mono's player spins forever where there is no sound device.
-                        Cyv.Pump(Function() False, 0.5)
-                        cyvaren.My.MyProject.Computer.Audio.Stop()
+                        Dim played = Path.Combine(Setup.Work, "sound.wav")
+                        File.Delete(played)
+                        Cyv.Raise(d.TXT0, Cyv.LeftClick())   ' plays voice00.wav into the sound-device stand-in
+                        ' The stand-in writes what is played but its last buffer (kept until the device is closed).
+                        Cyv.Pump(Function() File.Exists(played) AndAlso New FileInfo(played).Length > 44, 5)
+                        Dim data = If(File.Exists(played), File.ReadAllBytes(played).Skip(44).ToArray(), {})
+                        shown.Add(data.Length >= 4000 AndAlso data.SequenceEqual(Cyv.Wav().Skip(44).Take(data.Length)))
+                        ' Once played, no thread is left spinning (Mono's player spins where it finds no device).
+                        Dim cpu = Process.GetCurrentProcess().TotalProcessorTime
+                        Cyv.Pump(Function() False, 1)
+                        shown.Add((Process.GetCurrentProcess().TotalProcessorTime - cpu).TotalSeconds < 0.5)
                         Db.Query("givedat01", "UPDATE usergam SET gtext=@x WHERE userid=@id AND gnumber=302", "@x", "new phrase", "@id", Cyv.Id)
                         d.CmdUpd.PerformClick()
                         shown.Add(d.TXT1.Text)
@@ -357,7 +364,7 @@ Public Class CyvarenMenu
             Db.Query("givedat01", "UPDATE usergam SET gtext=@x WHERE userid=@id AND gnumber=302", "@x", "phrase 2", "@id", Cyv.Id)
         End Try
         Cyv.Rethrow()
-        Assert.That(shown, [Is].EqualTo(New Object() {"データシリアル　　5", New Size(55, 75), New Size(20, 30), True, False, "phrase 16", "face 32", "new phrase"}))
+        Assert.That(shown, [Is].EqualTo(New Object() {"データシリアル　　5", New Size(55, 75), New Size(20, 30), True, False, "phrase 16", "face 32", True, True, "new phrase"}))
         Assert.That(views, [Is].EqualTo({"キャラクター№2  41×61", "漫符№1"}))
         Assert.That(Ui.Messages, [Is].EqualTo({"確認|データをダウンロードしますか？", "処理結果|ダウンロードしました。"}))
         Assert.That(File.ReadAllBytes(Cyv.Beside("voice00.wav")), [Is].EqualTo(Cyv.Wav()))

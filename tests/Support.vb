@@ -4,8 +4,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' Runs once for all tests: copies each program's output folder to a fresh work folder, starts
-''' the SQL Server stand-in there on a fresh data folder, and points the stand-ins' logs and
-''' ComSpec at that folder.
+''' the SQL Server stand-in there on a fresh data folder, and points the stand-ins' logs,
+''' ComSpec and the sound device at that folder.
 ''' </summary>
 <SetUpFixture>
 Public Class Setup
@@ -26,6 +26,8 @@ Public Class Setup
         Environment.SetEnvironmentVariable("MCI_LOG", Path.Combine(Work, "mci.log"))
         Environment.SetEnvironmentVariable("SAPI_LOG", Path.Combine(Work, "sapi.log"))
         Environment.SetEnvironmentVariable("ComSpec", Path.Combine(Root, "stubs", "cmd", "cmd.sh"))
+        Environment.SetEnvironmentVariable("ALSA_CONFIG_PATH", Path.Combine(Root, "stubs", "alsa", "asound.conf"))
+        Environment.SetEnvironmentVariable("SOUND_LOG", Path.Combine(Work, "sound.wav"))
         server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(Root, "stubs", "sqlserver", "out", "sqlserver.exe") & """ """ & Path.Combine(Work, "db") & """") With {.UseShellExecute = False})
         For i = 1 To 100
             Try
