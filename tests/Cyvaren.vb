@@ -268,8 +268,7 @@ Public Class CyvarenMenu
         Dim folder = Path.Combine(Setup.Work, "reset-cyvaren")
         My.Computer.FileSystem.CopyDirectory(Setup.Folder("cyvaren"), folder, True)
         File.Copy(Path.Combine(Setup.Root, "out", "cyvaren", "KANKYOU.REC"), Path.Combine(folder, "KANKYOU.REC"), True)
-        Using p = Process.Start(New ProcessStartInfo("mono", """" & GetType(Driver).Assembly.Location & """ cyvaren """ & folder & """") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True})
+        Using p = Process.Start(Driver.Child("cyvaren", folder))
             Dim ended = p.WaitForExit(60000)
             If Not ended Then p.Kill()
             Assert.That(p.StandardOutput.ReadToEnd(), Does.Contain("MSGBOX 処理結果|設定を出荷時に戻しました。").And.Contain("message loop returned"))

@@ -9,6 +9,12 @@ Imports System.Reflection
 ''' handlers), so that a test can see it come up.
 ''' </summary>
 Public Module Driver
+    ''' <summary>How a test starts tests.exe NAME FOLDER as a child process, its output redirected.</summary>
+    Public Function Child(name As String, folder As String) As ProcessStartInfo
+        Return New ProcessStartInfo("mono", """" & GetType(Driver).Assembly.Location & """ " & name & " """ & folder & """") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+    End Function
+
     Public Function Main(args As String()) As Integer
         Dim domain = AppDomain.CreateDomain("updater")
         domain.SetData("args", args)

@@ -11,8 +11,7 @@ Public Class Updaters
     ''' <summary>Runs 実行 in folder (Driver) and waits for the program that it starts, if any, to show its menu.</summary>
     Private Shared Function Child(updater As String, folder As String) As String
         Dim out As New Text.StringBuilder
-        Dim p As New Process With {.StartInfo = New ProcessStartInfo("mono", """" & GetType(Driver).Assembly.Location & """ " & updater & " """ & folder & """") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True}}
+        Dim p As New Process With {.StartInfo = Driver.Child(updater, folder)}
         AddHandler p.OutputDataReceived, Sub(s, e)
                                              SyncLock out
                                                  out.AppendLine(e.Data)
@@ -24,7 +23,8 @@ Public Class Updaters
         Dim waited = Stopwatch.StartNew()
         Do While waited.ElapsedMilliseconds < 30000
             SyncLock out
-                If Not out.ToString().Contains("バージョンアップは終了しました。") OrElse out.ToString().Contains("ENTER: mitevik.cmenu:cmenu_Shown") OrElse out.ToString().Contains("ENTER: cyvaren.smenu:smenu_Shown") Then Exit Do
+                ' Nothing was started, or it has entered the Shown handler that Driver traces.
+                If Not out.ToString().Contains("バージョンアップは終了しました。") OrElse out.ToString().Contains("ENTER: ") Then Exit Do
             End SyncLock
             Threading.Thread.Sleep(200)
         Loop
