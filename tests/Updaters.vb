@@ -69,9 +69,11 @@ Public Class Updaters
         Assert.That(out, Does.Contain("ENTER: " & menu), "the updated program shows its menu")
     End Sub
 
-    <TestCase("marucvup", "mitevik", "honicdoc.pdf", "honicbk.exe")>
-    <TestCase("marusvup", "cyvaren", "honisdoc.pdf", "honisbk.exe")>
-    Public Sub NoUsersystemRowLeavesTheFolderAsItWas(updater As String, program As String, doc As String, backup As String)
+    <TestCase("marucvup", "mitevik", "honicdoc.pdf", "honicbk.exe", False)>
+    <TestCase("marusvup", "cyvaren", "honisdoc.pdf", "honisbk.exe", False)>
+    <TestCase("marucvup", "mitevik", "honicdoc.pdf", "honicbk.exe", True)>
+    <TestCase("marusvup", "cyvaren", "honisdoc.pdf", "honisbk.exe", True)>
+    Public Sub NoRowOrNothingUploadedLeavesTheFolderAsItWas(updater As String, program As String, doc As String, backup As String, versionsOnly As Boolean)
         Dim folder = Path.Combine(Setup.Work, "norow-" & program)
         My.Computer.FileSystem.CopyDirectory(Setup.Folder(program), folder, True)
         File.WriteAllText(Path.Combine(folder, program & ".exe"), "installed build")
@@ -81,8 +83,11 @@ Public Class Updaters
         Dim out As String
         Try
             Db.Query("giveid", "DELETE FROM usersystem")
+            ' A row whose exe and help columns are still NULL, as before the first upload.
+            If versionsOnly Then Db.Query("giveid", "INSERT INTO usersystem (maruversion1, maruversion2) VALUES (108, 109)")
             out = Child(updater, folder)
         Finally
+            Db.Query("giveid", "DELETE FROM usersystem")
             Dim names = row.Table.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToList()
             Db.Query("giveid", "INSERT INTO usersystem (" & String.Join(",", names) & ") VALUES (@" & String.Join(",@", names) & ")",
                      names.SelectMany(Function(c) {"@" & c, row(c)}).ToArray())

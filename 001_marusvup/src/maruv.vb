@@ -26,7 +26,7 @@ Public Class maruv
         Dim effile As String
         effile = IO.Path.Combine(My.Application.Info.DirectoryPath, "cyvaren.exe")
         msg = DnLoad_sys()
-        msg = DnLoad_doc()
+        msg = DnLoad_doc() And msg
         If msg Then
             msg = MsgBox("バージョンアップは終了しました。", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "処理結果")
             Call System.Diagnostics.Process.Start(effile)
@@ -101,12 +101,14 @@ ERR_PT:
             ConcatIPB = "dbserver.example\SQLEXPRESS"
         Else
             ConcatIP = ipadd1 & "." & ipadd2 & "." & ipadd3 & "." & ipadd4
-            ConcatIPB = ConcatIP & ",1433\SQLEXPRESS"
+            ConcatIPB = ConcatIP & "\SQLEXPRESS,1433"
         End If
         ConnectMoji = ""
         ConnectMoji = "Server=" & ConcatIPB & ";"
-        ConnectMoji = ConnectMoji & "User ID=puser01;"
-        ConnectMoji = ConnectMoji & "Password=YOUR_PASSWORD;"
+        ' The account is a setting of marusvup.exe.config, not part of the program.
+        Dim Settei = Configuration.ConfigurationManager.OpenExeConfiguration(Reflection.Assembly.GetExecutingAssembly().Location).AppSettings.Settings
+        ConnectMoji = ConnectMoji & "User ID=" & Settei("DbUser").Value & ";"
+        ConnectMoji = ConnectMoji & "Password=" & Settei("DbPassword").Value & ";"
         ConnectMoji = ConnectMoji & "Initial Catalog=giveid"
         ConnectMojiA = ConnectMoji
 
@@ -189,7 +191,7 @@ ERR_PT:
         Adapter.Fill(DS)                                          'SQLの実行とデータアダプタのFillメソッドによるデータセットへの格納
         '書込パート
 
-        If DS.Tables(0).Rows.Count < 1 Then
+        If DS.Tables(0).Rows.Count < 1 OrElse IsDBNull(DS.Tables(0).Rows(0).Item("dlsystem2")) Then
             msg = MsgBox("通信ERRまたはIDの不正", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "エラー")
             Exit Function
         Else
@@ -222,7 +224,7 @@ ERR_PT:
         Adapter.Fill(DS)                                          'SQLの実行とデータアダプタのFillメソッドによるデータセットへの格納
         '書込パート
 
-        If DS.Tables(0).Rows.Count < 1 Then
+        If DS.Tables(0).Rows.Count < 1 OrElse IsDBNull(DS.Tables(0).Rows(0).Item("helpdoc2")) Then
             msg = MsgBox("通信ERRまたはIDの不正", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "エラー")
             Exit Function
         Else
@@ -312,7 +314,7 @@ ERR_PT:
             lastupdate2 = DS.Tables(0).Rows(0).Item("lastupdate2").ToString
             lastupdate22 = DtDTHyo(lastupdate2)
 
-            vup = Format(maruversion2 / 100, "#.##")
+            vup = Format(maruversion2 / 100, "0.00")
             LB1.Text = "Ver " & vup & "  (" & lastupdate22 & ") へアップデートします"
 
         End If

@@ -28,7 +28,7 @@ Public Class maruv
 
         myPath = IO.Path.Combine(My.Application.Info.DirectoryPath, "mitevik.exe")
         flgBool = DnLoad_sys()
-        flgBool = DnLoad_doc()
+        flgBool = DnLoad_doc() And flgBool
 
         If flgBool = True Then
             flgBool = MsgBox("バージョンアップは終了しました。", vbInformation, "処理結果")
@@ -111,14 +111,16 @@ Label1:
             ipadd2X = CStr(ipadd2)
             ipadd3X = CStr(ipadd3)
             ipadd4X = CStr(ipadd4)
-            ConnectMojiX = ipadd1X & "." & ipadd2X & "." & ipadd3X & "." & ipadd4X & "," & "1433"
-            ConnectStr = ConnectMojiX & "\SQLEXPRESS"
+            ConnectMojiX = ipadd1X & "." & ipadd2X & "." & ipadd3X & "." & ipadd4X
+            ConnectStr = ConnectMojiX & "\SQLEXPRESS" & "," & "1433"
         End If
 
         ConnectMojiA = ""
         ConnectMojiA = "Server=" & ConnectStr & ";"
-        ConnectMojiA = ConnectMojiA & "User ID=puser01;"
-        ConnectMojiA = ConnectMojiA & "Password=YOUR_PASSWORD;"
+        ' The account is a setting of marucvup.exe.config, not part of the program.
+        Dim Settei = Configuration.ConfigurationManager.OpenExeConfiguration(Reflection.Assembly.GetExecutingAssembly().Location).AppSettings.Settings
+        ConnectMojiA = ConnectMojiA & "User ID=" & Settei("DbUser").Value & ";"
+        ConnectMojiA = ConnectMojiA & "Password=" & Settei("DbPassword").Value & ";"
         ConnectMojiA = ConnectMojiA & "Initial Catalog=giveid"
 
     End Sub
@@ -216,7 +218,7 @@ Label1:
         dbAdapter.Fill(dbDataSet)
 
         '取り出して、セッティングする。
-        If dbDataSet.Tables(0).Rows.Count < 1 Then
+        If dbDataSet.Tables(0).Rows.Count < 1 OrElse IsDBNull(dbDataSet.Tables(0).Rows(0).Item("dlsystem1")) Then
             ' 通信ERR又は番号が一致しない=0
             Retx = MsgBox("通信ERRまたはIDの不正", vbOKOnly + vbInformation, "エラー")
             Exit Function
@@ -293,7 +295,7 @@ Label1:
         dbAdapter.Fill(dbDataSet)
 
         '取り出して、セッティングする。
-        If dbDataSet.Tables(0).Rows.Count < 1 Then
+        If dbDataSet.Tables(0).Rows.Count < 1 OrElse IsDBNull(dbDataSet.Tables(0).Rows(0).Item("helpdoc1")) Then
             ' 通信ERR又は番号が一致しない=0
             Retx = MsgBox("通信ERRまたはIDの不正", vbOKOnly + vbInformation, "エラー")
             Exit Function
@@ -396,7 +398,7 @@ Label1:
             updatetmp = dbDataSet.Tables(0).Rows(0).Item("lastupdate1").ToString
             updatedttmp = DtDTHyo(updatetmp)
 
-            LB1.Text = "Ver " & Format(verxxx / 100, "#.##") & "  (" & updatedttmp & ") へアップデートします"
+            LB1.Text = "Ver " & Format(verxxx / 100, "0.00") & "  (" & updatedttmp & ") へアップデートします"
 
 
         End If
