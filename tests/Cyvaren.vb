@@ -213,7 +213,7 @@ Public Class CyvarenMenu
     End Sub
 
     <Test>
-    Public Sub IdRegistrationRefusesAnAddressOver255AndKeepsTheIdForAnUnknownOne()
+    Public Sub IdRegistrationRefusesABadAddressAndKeepsTheIdForAnUnknownOne()
         Cyv.Kankyou(user:="startuser")
         Dim part As String = Nothing
         Using m As cyvaren.smenu = Cyv.Menu()
@@ -223,13 +223,17 @@ Public Class CyvarenMenu
                                      d.TXT4.Text = "300"
                                      d.TXT5.Focus()
                                      part = d.TXT4.Text
+                                     d.TXT3.Focus()
+                                     d.TXT3.Text = ""
+                                     d.TXT5.Focus()
+                                     part &= d.TXT3.Text
                                      d.TXT5.Text = "nosuchid"
                                      d.CmdUpd.PerformClick()
                                  End Sub))
             m.IdRegisterItem.PerformClick()
         End Using
-        Assert.That(part, [Is].EqualTo("1"))
-        Assert.That(Ui.Messages.Skip(1), [Is].EqualTo({"範囲外|値が不正です。",
+        Assert.That(part, [Is].EqualTo("10"))
+        Assert.That(Ui.Messages.Skip(1), [Is].EqualTo({"範囲外|値が不正です。", "範囲外|値が不正です。",
             "未設定のID|サーバー[127.0.0.1]に接続できました。" & vbCrLf & "設定されていないIDです。" & vbCrLf & "ID:[ nosuchid ]",
             "登録|設定を登録しました。"}))
         Assert.That(Cyv.Rec().Skip(1).Take(5), [Is].EqualTo({"127", "0", "0", "1", """startuser"""}))
@@ -306,6 +310,22 @@ Public Class CyvarenMenu
         Assert.That(Cyv.Rec().Skip(7).Take(3), [Is].EqualTo({"3", "#TRUE#", """無"""}))
         Assert.That(Ui.Messages, [Is].EqualTo({"範囲外|値が不正です。(1～10)", "登録|設定を登録しました。",
             "制限|Shift無+Funtion無の設定はできません" & vbCrLf & "Shift有にしました。", "登録|設定を登録しました。"}))
+    End Sub
+
+    <Test>
+    Public Sub OperationThatCannotBeSavedResetsTheSettingsOnce()
+        Cyv.Kankyou()
+        Dim saved = Cyv.Rec()
+        Using m As cyvaren.smenu = Cyv.Menu()
+            Ui.Answer(Cyv.Dialog(Sub(x)
+                                     Using Hold(Cyv.Beside("KANKYOU.REC"), 10)
+                                         CType(x, cyvaren.dousa_set).CmdUpd.PerformClick()
+                                     End Using
+                                 End Sub))
+            m.OperationItem.PerformClick()
+        End Using
+        File.WriteAllLines(Cyv.Beside("KANKYOU.REC"), saved)
+        Assert.That(Ui.Messages.Select(Function(x) x.Split("|"c)(0)), [Is].EqualTo({"エラー", "ほにまる", "エラー", "環境設定の初期化", "登録"}))
     End Sub
 
     ' The designer hides this button; it lists the voices and speaks with the first two.

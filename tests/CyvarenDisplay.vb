@@ -114,9 +114,9 @@ Public Class CyvarenDisplay
         Assert.That(texts, [Is].EqualTo({"phrase 1", "phrase 1", "phrase 3"}))
         Dim dir = Setup.Folder("cyvaren")
         Assert.That(Cyv.Log("mci.log").Skip(mci), [Is].EqualTo({
-            "Open " & Path.Combine(dir, "voice00.wav") & " alias MySound type mpegvideo", "setaudio MySound volume to 700", "play MySound",
+            "Open """ & Path.Combine(dir, "voice00.wav") & """ alias MySound type mpegvideo", "setaudio MySound volume to 700", "play MySound",
             "stop MySound", "close MySound",
-            "Open " & Path.Combine(dir, "mk1.wav") & " alias MySound type mpegvideo", "setaudio MySound volume to 300", "play MySound",
+            "Open """ & Path.Combine(dir, "mk1.wav") & """ alias MySound type mpegvideo", "setaudio MySound volume to 300", "play MySound",
             "stop MySound", "close MySound"}))
         Assert.That(File.ReadAllBytes(Path.Combine(dir, "mk1.wav")), [Is].EqualTo(Cyv.Wav()), "the recorded voice of usergam 501")
         Assert.That(Cyv.Log("sapi.log").Skip(sapi), [Is].EqualTo({

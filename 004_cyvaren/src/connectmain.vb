@@ -11,7 +11,7 @@ Module connectmain
         If ipadd1 = 255 And ipadd2 = 255 And ipadd3 = 255 And ipadd4 = 255 Then
             server_ba = "dbserver.example\SQLEXPRESS"
         Else
-            server_ba = CStr(ipadd1) + "." + CStr(ipadd2) + "." + CStr(ipadd3) + "." + CStr(ipadd4) + ",1433" + "\" + "SQLEXPRESS"
+            server_ba = CStr(ipadd1) + "." + CStr(ipadd2) + "." + CStr(ipadd3) + "." + CStr(ipadd4) + "\" + "SQLEXPRESS" + ",1433"
         End If
 
         kumi = ""                                     'ユーザーデーター用
@@ -280,6 +280,8 @@ Module connectmain
         Dim T1 As String, T2 As Integer
         ' i = 3 with d1 = "png" gives c03.png.
         T1 = My.Application.Info.DirectoryPath + "\" + "c" + Right("00" + CStr(i), 2) + "." + d1
+        ' Binary mode writes over the old file without shortening it, so the old one goes first.
+        IO.File.Delete(T1)
         T2 = FreeFile()
         FileOpen(T2, T1, OpenMode.Binary)
         FilePut(T2, getbyte)
@@ -289,6 +291,7 @@ Module connectmain
     Private Function GazouDataSave2(ByVal getbyte() As Byte, ByVal d1 As String, ByVal i As Integer) As Boolean
         Dim T1 As String, T2 As Integer
         T1 = My.Application.Info.DirectoryPath + "\" + "m" + Right("00" + CStr(i), 2) + "." + d1
+        IO.File.Delete(T1)
         T2 = FreeFile()
         FileOpen(T2, T1, OpenMode.Binary)
         FilePut(T2, getbyte)
@@ -300,6 +303,7 @@ Module connectmain
         ' Right keeps two digits: 7 becomes "007" and then "07", and 12 becomes "0012" and then
         ' "12".
         T1 = My.Application.Info.DirectoryPath + "\" + "voice" + Right("00" + CStr(N1), 2) + ".wav"
+        IO.File.Delete(T1)
         T2 = FreeFile()
         FileOpen(T2, T1, OpenMode.Binary)
         FilePut(T2, getbyte)
@@ -362,7 +366,7 @@ Module connectmain
         uptmZ = FormatDateDisplay(updatetm)
         If W11 > NowVersion Then
             ' The version is stored times 100, so 125 shows as 1.25.
-            T1 = "新しいバージョンがあります。(Ver " + Format(W11 / 100.0, "#.##") + " ・ Upload " + uptmZ + ")"
+            T1 = "新しいバージョンがあります。(Ver " + Format(W11 / 100.0, "0.##") + " ・ Upload " + uptmZ + ")"
             T2 = "アップデートしますか？"
             L0 = MsgBox(T1 + vbCrLf + T2, vbYesNo + vbInformation, "バージョン確認")
             ' 6 is the Yes button, so True means a newer version exists and the user accepted it.

@@ -77,7 +77,7 @@ Public Class data_dl
 L0:
         ' i0 is the row being drawn when the error hit; rows after it stay unfilled.
         i = MsgBox("画像データがない又は対応していない可能性があります。" & CStr(i0) & ")",
-            48 & CStr(0), "表示エラー")
+            MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "表示エラー")
 
     End Sub
     Private Sub PicAA_MouseClick(sender As Object, e As MouseEventArgs)

@@ -86,9 +86,11 @@ Public Class dousa_set
         JPMoudle.Voice = JPMoudle.GetVoices.Item(0)
         JPMoudle.Speak("こんにちは。私の名前ははるかです。")
 
-        ' Item(1) needs at least two installed voices.
-        JPMoudle.Voice = JPMoudle.GetVoices.Item(1)
-        JPMoudle.Speak("my name is taro.")
+        ' Item(1) is there only when at least two voices are installed.
+        If JPMoudle.GetVoices.Count > 1 Then
+            JPMoudle.Voice = JPMoudle.GetVoices.Item(1)
+            JPMoudle.Speak("my name is taro.")
+        End If
         JPMoudle = Nothing
     End Sub
 End Class

@@ -5,7 +5,7 @@ Imports System.Runtime.InteropServices
 Module maru_s_main
 
     Declare Function GetSystemMetrics Lib "user32" Alias "GetSystemMetrics" (ByVal nIndex As Integer) As Integer
-    Declare Function timeGetTime Lib "winmm.dll" Alias "timeGetTime" () As Long
+    Declare Function timeGetTime Lib "winmm.dll" Alias "timeGetTime" () As UInteger
     Dim nStart As Long, nEnd As Long, FcEnd As Boolean
 
     Public GameWidth As Short, GameHeight As Short
@@ -131,6 +131,7 @@ ERROR_RTN:
     End Sub
     Public Sub KanriSet()
         Dim FN As String, FNO As Integer, ermes As Short
+        Static Resetting As Boolean
         FNO = FreeFile()
         On Error GoTo ERROR_RTN
         FN = My.Application.Info.DirectoryPath & "\KANKYOU.REC"
@@ -150,8 +151,12 @@ ERROR_RTN:
 ERROR_RTN:
         ermes = MsgBox("データが不正です！(KANRISET)" & vbCrLf & Err.Description, vbCritical + vbOKOnly, "エラー")
         FileClose(FNO)
+        ' KanriInit saves through here again: when that save fails too, the reset is not repeated.
+        If Resetting Then Exit Sub
+        Resetting = True
         ermes = MsgBox("環境設定データを初期設定に戻します。", vbExclamation + vbOKOnly, "ほにまる")
         Call KanriInit()
+        Resetting = False
     End Sub
     Public Function FormatDateTimeDisplay(ByVal D1 As String) As String
         Dim s1 As String, s2 As String
@@ -233,11 +238,11 @@ ERROR_RTN:
     Public Function CreateImage(ByVal filename As String) As Image
 
         ' A missing or unreadable file throws here. Callers using On Error handle it in their own
-        ' handler.
-        Dim fs As New FileStream(filename,
-            FileMode.Open, FileAccess.Read)
-        CreateImage = Image.FromStream(fs)
-        fs.Close()
+        ' handler. The image is copied, as one read from a stream needs the stream as long as it is used.
+        Using fs As New FileStream(filename,
+            FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(fs)
+            CreateImage = New Bitmap(img)
+        End Using
 
     End Function
 

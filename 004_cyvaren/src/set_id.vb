@@ -55,9 +55,9 @@ Public Class set_id
     Private Sub Txtc_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
         Dim ctlindex As Integer, k As Long
         ctlindex = CtrlArr.GetIndex(sender, TxtC)
-        ' Only the four address parts are range-checked (0 to 255). The user ID is not checked.
+        ' Only the four address parts are checked (a number from 0 to 255). The user ID is not checked.
         If ctlindex <= 4 Then
-            If Val(TxtC(ctlindex).Text) < 0 Or 255 < Val(TxtC(ctlindex).Text) Then
+            If Not IsNumeric(TxtC(ctlindex).Text) OrElse (Val(TxtC(ctlindex).Text) < 0 Or 255 < Val(TxtC(ctlindex).Text)) Then
                 k = MsgBox("値が不正です。", MsgBoxStyle.Exclamation, "範囲外")
                 ' This restores the text captured on Enter, and Cancel keeps focus in the box.
                 TxtC(ctlindex).Text = predat
@@ -102,7 +102,7 @@ Public Class set_id
         If maru_s_main.ipadd1 = 255 And maru_s_main.ipadd2 = 255 And maru_s_main.ipadd3 = 255 And maru_s_main.ipadd4 = 255 Then
             serverU = "dbserver.example\SQLEXPRESS"
         Else
-            serverU = maru_s_main.ipadd1 & "." & maru_s_main.ipadd2 & "." & maru_s_main.ipadd3 & "." & maru_s_main.ipadd4 & ",1433\SQLEXPRESS"
+            serverU = maru_s_main.ipadd1 & "." & maru_s_main.ipadd2 & "." & maru_s_main.ipadd3 & "." & maru_s_main.ipadd4 & "\SQLEXPRESS,1433"
         End If
         moji1 = ""
         moji1 = "Server=" & serverU & ";"

@@ -41,7 +41,8 @@ Module voicedo
         Call Application.DoEvents()
 
         ' The mpegvideo device type also opens compressed files such as MP3, not only WAV.
-        IR = "Open " + D1 + " alias MySound type mpegvideo"
+        ' The path is quoted, so a path with spaces stays one argument.
+        IR = "Open """ + D1 + """ alias MySound type mpegvideo"
         RE = ""
         Call mciSendString(IR, RE, 0, 0)           '開くコマンド
 

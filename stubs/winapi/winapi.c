@@ -141,18 +141,9 @@ int mciSendStringA(const char *cmd, char *ret, unsigned int retlen, int callback
     if (!word(&s, verb, sizeof verb) || !word(&s, name, sizeof name)) return MCIERR_UNRECOGNIZED_COMMAND;
 
     if (!strcasecmp(verb, "open")) {
-        /* "open FILE alias A [type T]" or "open new type waveaudio alias A"; FILE is quoted, or
-         * runs up to " alias " and may then hold spaces */
-        const char *a = cmd + strspn(cmd, " ") + 4;
-        char *e;
-        a += strspn(a, " ");
-        if (*a == '"') word(&a, name, sizeof name);
-        else {
-            for (s = a; *s && strncasecmp(s, " alias ", 7); s++) ;
-            snprintf(name, sizeof name, "%.*s", (int)(s - a), a);
-            if ((e = strcasestr(name, " type "))) *e = 0;
-            a = s;
-        }
+        /* "open FILE alias A [type T]" or "open new type waveaudio alias A"; as in MCI, a FILE
+         * with spaces must be quoted, else its first word is taken for it */
+        const char *a = s;
         if (!(a = strcasestr(a, "alias ")) || (a += 6, !word(&a, w, sizeof w))) return MCIERR_UNRECOGNIZED_COMMAND;
         if (find(w)) return MCIERR_DUPLICATE_ALIAS;
         for (i = 0; i < 16 && devs[i].used; i++) ;
