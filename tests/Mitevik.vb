@@ -299,14 +299,14 @@ Public Class MitevikMenu
         Assert.That(labels, [Is].EqualTo("トーク音声 №3|テキスト [" & talk & "]|ファイル [" & voice & "]"))
         ' The computer voice previews speak the talk; the recorded voice plays its file at volume x 100.
         Assert.That(File.ReadAllLines(Path.Combine(Setup.Work, "sapi.log")).Last(), Does.EndWith(vbTab & 10 * pcVol & vbTab & pcSpeed - 5 & vbTab & talk))
-        Assert.That(File.ReadAllText(Path.Combine(Setup.Work, "mci.log")), Does.Contain("Open " & voice & " alias MySound type mpegvideo" & vbLf & "setaudio MySound volume to 900"))
+        Assert.That(File.ReadAllText(Path.Combine(Setup.Work, "mci.log")), Does.Contain("Open """ & voice & """ alias MySound type mpegvideo" & vbLf & "setaudio MySound volume to 900"))
         Assert.That(Honi(124), [Is].EqualTo("9"))
     End Sub
 
     <Test>
     Public Sub RecordingSavesTheVoiceToAChosenFile()
         Dim wav = Path.Combine(Setup.Work, "rec.wav")
-        Dim again = ""
+        Dim again = "", cancelled = "", overStopped = ""
         File.Delete(wav)
         Dim record = Dlg(Sub(d)
             Dim v As mitevik.voice_on = d
@@ -317,15 +317,27 @@ Public Class MitevikMenu
             v.CmdA.PerformClick()
             again = v.LB3.Text
             v.CmdStp.PerformClick()
+            ' Stopped, and the save dialog cancelled: ready to record again.
+            v.CmdA.PerformClick()
+            v.CmdA.PerformClick()
+            cancelled = v.CmdStp.Visible & "|" & v.CmdB.Enabled & "|" & v.CmdA.Text
+            ' Ten seconds (20 ticks) are the limit; then cancelled before the form closes itself.
+            v.CmdA.PerformClick()
+            For i = 1 To 20
+                GetType(Windows.Forms.Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v.TM1, {EventArgs.Empty})
+            Next
+            v.CmdStp.PerformClick()
+            overStopped = v.CmdA.Enabled & "|" & v.LB2.Visible
         End Sub)
         Using f As mitevik.cmenu = Ready(Dlg(Sub(d) CType(d, mitevik.talk_set).CmdR.PerformClick()), record, PickFile(wav))
             f.MN230.PerformClick()
         End Using
         Dim mk2 = Dir() & "\mk2.wav"
         Assert.That(Text.Encoding.ASCII.GetString(File.ReadAllBytes(wav), 0, 4), [Is].EqualTo("RIFF"))
-        Assert.That(Ui.Messages, [Is].EqualTo({"処理結果|" & wav & "に保存しました。", "中断|キャンセルしました。"}))
+        Assert.That(Ui.Messages, [Is].EqualTo({"処理結果|" & wav & "に保存しました。", "中断|キャンセルしました。", "中断|キャンセルしました。"}))
+        Assert.That({cancelled, overStopped}, [Is].EqualTo({"False|True|録音(&A)", "True|False"}))
         ' 再生 plays the recording just made, and 録音 then records again.
-        Assert.That(File.ReadAllText(Path.Combine(Setup.Work, "mci.log")), Does.Contain("record file" & vbLf & "stop file" & vbLf & "save file """ & mk2 & """").And.Contain("Open " & mk2 & " alias MySound"))
+        Assert.That(File.ReadAllText(Path.Combine(Setup.Work, "mci.log")), Does.Contain("record file" & vbLf & "stop file" & vbLf & "save file """ & mk2 & """").And.Contain("Open """ & mk2 & """ alias MySound"))
         Assert.That(again, [Is].EqualTo("録音中"))
     End Sub
 
@@ -342,6 +354,25 @@ Public Class MitevikMenu
     End Sub
 
     <Test>
+    Public Sub EmoticonsThatCannotBeSavedResetTheSettingsOnce()
+        Dim saved = File.ReadAllText(Dir("HONIDATA.REC"))
+        Dim faces = Dlg(Sub(d)
+            CType(d, mitevik.kao_set).TXT05.Text = "(-_-)"
+            Using Hold(Dir("HONIDATA.REC"), 10)
+                CType(d, mitevik.kao_set).CmdU.PerformClick()
+            End Using
+        End Sub)
+        Try
+            Using f As mitevik.cmenu = Ready(faces, DialogResult.Yes)
+                f.MN240.PerformClick()
+            End Using
+            Assert.That(Ui.Messages.Select(Function(m) m.Split("|"c)(0)), [Is].EqualTo({"確認", "エラー", "ほにまる", "エラー", "設定データの初期化"}))
+        Finally
+            File.WriteAllText(Dir("HONIDATA.REC"), saved)
+        End Try
+    End Sub
+
+    <Test>
     Public Sub UploadSendsTheSavedSettings()
         Dim id = Bound()
         Dim wav = Path.Combine(Setup.Work, "up.wav")
@@ -352,16 +383,20 @@ Public Class MitevikMenu
         lines(65) = """(=^・^=)"""
         File.WriteAllLines(Dir("HONIDATA.REC"), lines)
         Dim count = CInt(Db.Value("givedat01", "SELECT gcnt FROM usergam WHERE userid=@id AND gnumber=1", "@id", id))
-        Dim edited = ""
+        Dim edited = "", clickable = True
         Dim upload = Dlg(Sub(d)
-            edited = CType(d, mitevik.data_up).LB4.Text
-            CType(d, mitevik.data_up).CmdU.PerformClick()
+            Dim u As mitevik.data_up = d
+            edited = u.LB4.Text
+            ' While the upload runs (and lets clicks in), アップロード takes none.
+            AddHandler u.LB1.TextChanged, Sub() If u.LB1.Text = "キャラアップロード中" Then clickable = u.CmdU.Enabled
+            u.CmdU.PerformClick()
         End Sub)
         Using f As mitevik.cmenu = Ready(upload, DialogResult.Yes)
             f.MN250.PerformClick()
         End Using
         Assert.That(edited, [Is].EqualTo("23/12/01 12:00:00"))
         Assert.That(Ui.LastMessage(), [Is].EqualTo("処理結果|アップロードしました。"))
+        Assert.That(clickable, [Is].False)
         Dim g = Db.Query("givedat01", "SELECT gnumber,guse,gtext,gdata,gcnt FROM usergam WHERE userid=@id AND gnumber IN (1,301,401) ORDER BY gnumber", "@id", id).Rows
         Assert.That({g(0)("gcnt"), g(1)("guse"), g(2)("gtext")}, [Is].EqualTo({count + 1, 1, "(=^・^=)"}))
         Assert.That(g(1)("gdata"), [Is].EqualTo(File.ReadAllBytes(wav)))
@@ -438,6 +473,27 @@ Public Class MitevikMenu
             Assert.That(Db.Value("giveid", "SELECT mailaddress FROM userdata WHERE userid=@id", "@id", id), [Is].EqualTo("me@example.com"))
             Assert.That(File.ReadAllText(Dir("KANKYOU.REC")), Does.Contain("""me@example.com"""))
         Finally
+            Exec("giveid", "UPDATE userdata SET mailaddress=NULL WHERE userid=@id", "@id", id)
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub IdRegistrationThatCannotBeSavedResetsTheSettingsOnce()
+        Dim id = Bound()
+        Dim saved = File.ReadAllText(Dir("KANKYOU.REC"))
+        Dim mail = Dlg(Sub(d)
+            CType(d, mitevik.id_set).TXT6.Text = "me@example.com"
+            Using Hold(Dir("KANKYOU.REC"), 10)
+                CType(d, mitevik.id_set).CmdUpd.PerformClick()
+            End Using
+        End Sub)
+        Try
+            Using f As mitevik.cmenu = Ready(mail)
+                f.MN310.PerformClick()
+            End Using
+            Assert.That(Ui.Messages.Select(Function(m) m.Split("|"c)(0)), [Is].EqualTo({"通信結果", "エラー", "ほにまる", "エラー", "環境設定の初期化", "登録"}))
+        Finally
+            File.WriteAllText(Dir("KANKYOU.REC"), saved)
             Exec("giveid", "UPDATE userdata SET mailaddress=NULL WHERE userid=@id", "@id", id)
         End Try
     End Sub

@@ -217,6 +217,7 @@ Public Class MitevikControl
 
     <Test>
     Public Sub TalkEmoticonAndMarkDialogs()
+        Dim typed = ""
         Screen(Sub(d)
             Dim m As mitevik.main = d
             For Each b In {m.CmdTalkSet, m.CmdKaoSet, m.CmdManSet, m.CmdManSet}
@@ -231,6 +232,14 @@ Public Class MitevikControl
                 t.CmdOK.PerformClick()
             End Sub),
         Dlg(Sub(d)
+                ' Typed text that is no number is put back at OK, and the dialog stays.
+                CType(d, mitevik.dlgkao).DmUP1.Text = "x"
+                Try
+                    CType(d, mitevik.dlgkao).CmdOK.PerformClick()
+                    typed = CType(d, mitevik.dlgkao).DmUP1.Text & "|" & d.Visible
+                Catch ex As Exception
+                    typed = ex.Message
+                End Try
                 CType(d, mitevik.dlgkao).DmUP1.SelectedItem = "8"
                 CType(d, mitevik.dlgkao).CmdOK.PerformClick()
             End Sub),
@@ -241,6 +250,7 @@ Public Class MitevikControl
         ' The last mark dialog is closed without OK: nothing is sent.
         Assert.That(Col("cmdno"), [Is].EqualTo({110, 160, 70, 0}))
         Assert.That({Col("talktm")(0), Col("talkhyo1")(0), Col("kaotm")(1), Col("mantm")(2)}, [Is].EqualTo({7, 1, 8, 9}))
+        Assert.That(typed, [Is].EqualTo("5|True"))
     End Sub
 
     <Test>
@@ -310,8 +320,11 @@ Public Class MitevikControl
         Screen(Sub(d)
             Raise(CType(d, mitevik.main).CmdUU, "OnMouseDown", Mouse())
             Exec("givedat01", "UPDATE usersg SET cmdno=999 WHERE userid=@id", "@id", id)
+            ' A move pressed before the screen has seen it: the screen closes and sends nothing.
+            Raise(CType(d, mitevik.main).CmdUU, "OnMouseDown", Mouse())
         End Sub)
         Assert.That(Ui.Messages, [Is].EqualTo({"確認|操られ側が終了しました。" & vbCrLf & "処理を終了します。"}))
+        Assert.That(Db.Value("givedat01", "SELECT cmdno FROM usersg WHERE userid=@id", "@id", id), [Is].EqualTo(999))
     End Sub
 
     <Test>

@@ -19,7 +19,8 @@ Public Class Setup
 
     <OneTimeSetUp>
     Public Sub Start()
-        Work = Path.Combine(Path.GetTempPath(), "honitest-" & Process.GetCurrentProcess().Id)
+        ' A folder name with a space, as a user's folder may have.
+        Work = Path.Combine(Path.GetTempPath(), "honi test-" & Process.GetCurrentProcess().Id)
         For Each p In {"mitevik", "cyvaren"}
             My.Computer.FileSystem.CopyDirectory(Path.Combine(Root, "out", p), Folder(p), True)
         Next
@@ -63,6 +64,19 @@ Public Class Setup
         End Try
     End Sub
 End Class
+
+''' <summary>Files as a test finds or leaves them.</summary>
+Public Module Files
+    ''' <summary>
+    ''' Holds file open unshared, so that a program's save of it fails, until disposed or the seconds pass.
+    ''' Mono empties the file before it finds it shared, so the test puts the text back.
+    ''' </summary>
+    Public Function Hold(file As String, seconds As Integer) As IDisposable
+        Dim s As New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.None)
+        Threading.Tasks.Task.Delay(seconds * 1000).ContinueWith(Sub(t) s.Dispose())
+        Return s
+    End Function
+End Module
 
 ''' <summary>
 ''' Answers the message boxes and dialogs that a handler opens, as a user would: a watcher

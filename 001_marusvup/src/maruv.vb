@@ -314,7 +314,7 @@ ERR_PT:
             lastupdate2 = DS.Tables(0).Rows(0).Item("lastupdate2").ToString
             lastupdate22 = DtDTHyo(lastupdate2)
 
-            vup = Format(maruversion2 / 100, "0.00")
+            vup = Format(maruversion2 / 100, "0.##")
             LB1.Text = "Ver " & vup & "  (" & lastupdate22 & ") へアップデートします"
 
         End If

@@ -55,6 +55,7 @@ Public Class chara_set
         LB12.Text = "ファイルサイズ : " & Format(FileLen(UseFNM(Gindex)), "#,###") & " Byte"
         ' PIC99 is hidden and uses AutoSize; Mono does not resize a hidden AutoSize box, so its size
         ' is set to the image's preferred size, and its Width and Height are shown as the image size.
+        If PIC99.Image IsNot Nothing Then PIC99.Image.Dispose()
         PIC99.Image = Image.FromFile(UseFNM(Gindex))
         PIC99.Size = PIC99.PreferredSize
         LB13.Text = "横 : " & CStr(PIC99.Width) & " dot"
@@ -73,11 +74,12 @@ Public Class chara_set
             Dim lngLen As Integer = FileLen(OFD.FileName)
             ' The limit is 1,000,000 bytes; 1,234,567 bytes is shown as "1.23".
             If lngLen > 1000000 Then
-                Dim Rstr As Short = MsgBox("1MBバイト以上の画像は設定できません。" & vbCrLf & "[ " & Format(lngLen / 1000000, "0.##") & " Byte ]" _
+                Dim Rstr As Short = MsgBox("1MBバイト以上の画像は設定できません。" & vbCrLf & "[ " & Format(lngLen / 1000000, "0.##") & " MB ]" _
                                            , 0 + 48, "サイズ制限")
                 Exit Sub
             End If
             UseFNM(Gindex) = OFD.FileName
+            If PicBk(Gindex).Image IsNot Nothing Then PicBk(Gindex).Image.Dispose()
             PicBk(Gindex).Image = Image.FromFile(UseFNM(Gindex))
             Gexists(Gindex) = True
         End If

@@ -297,7 +297,7 @@ ErrHandler:
             End If
 
             If (ds.Tables(0).Rows(0)("gdata") Is System.DBNull.Value) Then 'データがNULLの時処理
-                Debugger.Break()
+                HaikeiNow = Nothing
 
             Else                                           'データがNULlでない時処理
                 Dim datalst As Byte() = _
@@ -394,9 +394,9 @@ label1:
 
         If SvVer1 > NowVersion Then
 
-            ' The version is stored in hundredths, so 123 shows as "1.23". "#.##" drops trailing
-            ' zeros, so 120 shows as "1.2".
-            message1 = "新しいバージョンがあります。" & "(Ver " & Format(SvVer1 / 100, "#.##") & _
+            ' The version is stored in hundredths, so 123 shows as "1.23". "0.##" drops trailing
+            ' zeros, so 120 shows as "1.2", and keeps the leading zero of 95, "0.95".
+            message1 = "新しいバージョンがあります。" & "(Ver " & Format(SvVer1 / 100, "0.##") & _
                                               " ・ Upload " & LU_hyo & ")"
             message2 = "アップデートしますか？"
             rtn = MsgBox(message1 & vbCrLf & _

@@ -20,6 +20,8 @@ Public Class data_up
         MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
         ' Any answer but Yes leaves without sending anything.
         If Res <> vbYes Then Exit Sub
+        ' The DoEvents below would let a second click start a second upload inside this one.
+        CmdU.Enabled = False
 
         LB1.Visible = True
 

@@ -6,7 +6,9 @@ Public Class dlgkao
     End Sub
 
     Private Sub CmdOK_Click(sender As Object, e As EventArgs) Handles CmdOK.Click
-        ' CByte turns the chosen item text into a number, so "10" stores 10.
+        ' CByte turns the chosen item text into a number, so "10" stores 10. Typed text that is no
+        ' number from 0 to 255 is put back to the stored value.
+        If Not Byte.TryParse(DmUP1.Text, Nothing) Then DmUP1.Text = KaoTM : Exit Sub
         KaoTM = CByte(DmUP1.Text)
         DlgSyoriFL = 0
         Me.Close()

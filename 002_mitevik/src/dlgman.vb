@@ -4,7 +4,9 @@ Public Class dlgman
         DmUP1.Text = ManTM
     End Sub
     Private Sub CmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdOK.Click
-        ' Only OK stores the text and clears DlgSyoriFL; other closes keep both.
+        ' Only OK stores the text and clears DlgSyoriFL; other closes keep both. Typed text that is no
+        ' number from 0 to 255 is put back to the stored value.
+        If Not Byte.TryParse(DmUP1.Text, Nothing) Then DmUP1.Text = ManTM : Exit Sub
         ManTM = DmUP1.Text
         DlgSyoriFL = 0
         Me.Close()

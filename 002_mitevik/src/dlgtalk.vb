@@ -14,7 +14,9 @@ Public Class dlgtalk
         If TalkSyu = 1 Then OP5.Checked = True
     End Sub
     Private Sub CmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdOK.Click
-        ' The text is stored as entered, unchecked against the list.
+        ' The text is stored as entered, unchecked against the list, when it is a number from 0 to
+        ' 255; other text is put back to the stored value.
+        If Not Byte.TryParse(DmUP1.Text, Nothing) Then DmUP1.Text = TalkTM : Exit Sub
         TalkTM = DmUP1.Text
         If OP1.Checked = True Then TalkHyo1 = 0
         If OP2.Checked = True Then TalkHyo1 = 1

@@ -125,9 +125,14 @@ Public Class id_set
     Private Sub CmdUpd_Click(sender As Object, e As EventArgs) Handles CmdUpd.Click
         Dim msgans As Short, Midokan As Boolean
 
-        ' A user ID shorter than 8 characters is rejected before any shared value is changed.
+        ' A user ID shorter than 8 characters, or a mail address shorter than 3, is rejected before
+        ' any shared value is changed.
         If Len(TxtC(5).Text) < 8 Then
             msgans = MsgBox("idが正しくありません。", MsgBoxStyle.Exclamation, "警告")
+            Exit Sub
+        End If
+        If Len(TxtC(6).Text) < 3 Then
+            msgans = MsgBox("メールアドレスが正しくありません。", MsgBoxStyle.Exclamation, "警告")
             Exit Sub
         End If
         ipadd1 = TxtC(1).Text
@@ -137,10 +142,6 @@ Public Class id_set
         UserCode = TxtC(5).Text
         usermailaddress = TxtC(6).Text
 
-        If Len(usermailaddress) < 3 Then
-            msgans = MsgBox("メールアドレスが正しくありません。", MsgBoxStyle.Exclamation, "警告")
-            Exit Sub
-        End If
         ' Runs after the new IP octets and user ID are stored in the shared fields.
         ConnectSet()
 

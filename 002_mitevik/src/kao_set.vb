@@ -28,7 +28,8 @@ Public Class kao_set
         Dim i3 As Integer
         For i3 = 1 To 32
             AddHandler Txtx(i3).Enter, AddressOf Txtx_Enter
-            AddHandler Txtx(i3).Validating, AddressOf Txtx_Validating
+            ' Leave, as Validating comes only after the next box's Enter and would take its highlight.
+            AddHandler Txtx(i3).Leave, AddressOf Txtx_Validating
             AddHandler Txtx(i3).KeyDown, AddressOf Txtx_KeyDown
         Next i3
 
@@ -106,7 +107,7 @@ Public Class kao_set
 
     End Sub
 
-    Private Sub Txtx_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub Txtx_Validating(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim TextY As Integer
         Dim i As Short
 

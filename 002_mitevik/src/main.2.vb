@@ -440,6 +440,7 @@ Partial Public Class main
                 ManNo = idx
 
                 stmsg = "漫符(" & idx + 1 & ")"
+                PCX2.Image.Dispose()
                 PCX2.Image = ManPuImg(PicBB(idx).Image)
                 ' Mode 2 shows the symbol without starting TM4. The other modes restart it from a
                 ' zero count.

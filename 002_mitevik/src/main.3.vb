@@ -43,8 +43,12 @@ Partial Public Class main
         LBST.Text = stmsg
 
         '送信できるか処理
+        Dim Started As Boolean = StartFlg
         Dim ii As Short = SousinAdmit("送信できるかどうかチェック")
         LBST.Text = stmsg
+        ' SousinAdmit has closed the form when the check failed (-999), or when the display has ended
+        ' or restarted since the last send (StartFlg cleared): nothing more is sent.
+        If ii = -999 Or (Started And Not StartFlg) Then Exit Function
 
         Dim LE As Long
 
@@ -361,6 +365,7 @@ ER999:
         'キャラ枠
         Dim HLL1 As Short = (660 - WW1) / 2
         e.Graphics.DrawRectangle(DrPen, 15 + HLL1, 10, WW1, HH1)
+        DrPen.Dispose()
 
         If HaiKeiHyoFlg Then
             If HaikeiNow Is Nothing Then

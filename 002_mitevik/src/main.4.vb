@@ -538,7 +538,7 @@ Partial Public Class main
         End If
         ManZoom += msw
         If ManZoom > 300 Then ManZoom = 300
-        If ManZoom < 10 Then ManZoom = 20
+        If ManZoom < 10 Then ManZoom = 10
 
         LBN2.Text = "漫符  " & ManZoom & "%"
         PCX2.Width = ZahyouCh(Int(BManWW * (ManZoom / 100) + 0.5))
@@ -713,6 +713,8 @@ Partial Public Class main
     '                        漫符　表示・非表示
     '------------------------------------------------------------------------
     Private Sub BTX2_Click(sender As Object, e As EventArgs) Handles BTX2.Click
+        ' Each picture shown here is loaded for PCX2 alone, so the one it replaces is disposed.
+        PCX2.Image.Dispose()
         If ManHyoFlg = True Then
             PCX2.Image = System.Drawing.Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "manpudis.png"))
             stmsg = "漫符非表示"
@@ -724,6 +726,7 @@ Partial Public Class main
             ' If BBexist(ManNo) is false, the default manpu.png stays and nothing is sent, but the
             ' button text and ManHyoFlg still switch to the shown state.
             If BBexist(ManNo) Then
+                PCX2.Image.Dispose()
                 PCX2.Image = ManPuImg(PicBB(ManNo).Image)
                 ' In mode 2 the symbol stays up with no timer.
                 If ManHyo1 <> 2 Then

@@ -28,7 +28,7 @@ Module maru_c_main
     Public UpDateUpTm As String
     Public UpDateCnt As Integer
 
-    Public Declare Function timeGetTime Lib "winmm.dll" () As Long
+    Public Declare Function timeGetTime Lib "winmm.dll" () As UInteger
 
     Public ipadd1 As Short
     Public ipadd2 As Short
@@ -159,11 +159,11 @@ Module maru_c_main
         Dim ConnectHostName As String
 
         ' All four parts equal to 255 means "use the named host". Any other value connects by IP
-        ' on port 1433 to the SQLEXPRESS instance, in the form a1.a2.a3.a4,1433\SQLEXPRESS.
+        ' on port 1433 to the SQLEXPRESS instance, in the form a1.a2.a3.a4\SQLEXPRESS,1433.
         If ipadd1 = 255 And ipadd2 = 255 And ipadd3 = 255 And ipadd4 = 255 Then
             ConnectHostName = "dbserver.example\SQLEXPRESS"
         Else
-            ConnectHostName = ipadd1 & "." & ipadd2 & "." & ipadd3 & "." & ipadd4 & ",1433\SQLEXPRESS"
+            ConnectHostName = ipadd1 & "." & ipadd2 & "." & ipadd3 & "." & ipadd4 & "\SQLEXPRESS,1433"
         End If
 
         TmpSTR = ""
@@ -493,6 +493,7 @@ ER:
     Public Sub KanriSet()
 
         Dim ERRR As Short
+        Static Resetting As Boolean
         Dim DirL As String
         Dim buf As String
         Dim Fn As Integer
@@ -528,14 +529,19 @@ ER:
 ER:
         ERRR = MsgBox("データが不正です！(KANRISET)" & vbCrLf & Err.Description, MsgBoxStyle.Critical, "エラー")
         FileClose(Fn)
+        ' KanriInit saves through here again: when that save fails too, the reset is not repeated.
+        If Resetting Then Exit Sub
+        Resetting = True
         ERRR = MsgBox("環境設定データを初期設定に戻します。", MsgBoxStyle.Exclamation, "ほにまる")
         KanriInit()
+        Resetting = False
 
     End Sub
 
     Public Sub HoniDataSet()
 
         Dim ERRR As Short
+        Static Resetting As Boolean
         Dim DirL As String
         Dim Fn As Integer
         Dim cnt As Integer
@@ -619,8 +625,12 @@ ER:
 ER:
         ERRR = MsgBox("データが不正です！(HONIDATA-WRITE)" & vbCrLf & Err.Description, MsgBoxStyle.Critical, "エラー")
         FileClose(Fn)
+        ' HoniDataInit saves through here again: when that save fails too, the reset is not repeated.
+        If Resetting Then Exit Sub
+        Resetting = True
         ERRR = MsgBox("設定データを初期設定に戻します。", MsgBoxStyle.Exclamation, "ほにまる")
         HoniDataInit()
+        Resetting = False
 
     End Sub
 

@@ -104,12 +104,12 @@ Public Class voice_on
                 Console.WriteLine(SF1.FileName)
                 ' mk2.wav receives every recording before it is copied, so it cannot be the
                 ' destination.
-                If A_string.Right(SF1.FileName, 7) = "mk1.wav" Then
+                If LCase(A_string.Right(SF1.FileName, 7)) = "mk1.wav" Then
                     retint = MsgBox("mk1.wavはシステムで使用しています。" & vbCrLf &
                  "上書き保存はできません。", MsgBoxStyle.Exclamation, "制限")
                     Call Settei_Init()
                     Exit Sub
-                ElseIf A_string.Right(SF1.FileName, 7) = "mk2.wav" Then
+                ElseIf LCase(A_string.Right(SF1.FileName, 7)) = "mk2.wav" Then
                     retint = MsgBox("mk2.wavはシステムで使用しています。" & vbCrLf &
                  "上書き保存はできません。", MsgBoxStyle.Exclamation, "制限")
                     Call Settei_Init()
@@ -120,6 +120,8 @@ Public Class voice_on
                 FileCopy(PathSaveWaveFile, SF1.FileName)
 
                 retint = MsgBox(SF1.FileName & "に保存しました。", MsgBoxStyle.Information, "処理結果")
+                Call Settei_Init()
+            Else
                 Call Settei_Init()
             End If
         End If
@@ -226,6 +228,9 @@ ERRPROC:
 
         CmdStp.Visible = False
         CmdA.Text = "録音(&A)"
+        ' A recording that ran past 10 seconds disabled 録音 and showed the time-over label.
+        CmdA.Enabled = True
+        LB2.Visible = False
         CmdB.Enabled = True
         CmdC.Enabled = True
 

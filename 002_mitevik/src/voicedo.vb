@@ -47,7 +47,8 @@ Module voicedo
             mciSendString(Cmnd, Ret_C, CType(0, UInteger), 0)
         End If
         Application.DoEvents()      'メッセージを処理する
-        Cmnd = "Open " + D1 + " alias " + "MySound type mpegvideo"
+        ' D1 is quoted, so a path with spaces stays one argument.
+        Cmnd = "Open """ + D1 + """ alias " + "MySound type mpegvideo"
         Ret_C = ""
         mciSendString(Cmnd, Ret_C, CType(0, UInteger), 0)
         '対象の音声WAVを開く
@@ -101,7 +102,8 @@ Module voicedo
         ' FileName is quoted, so a path with spaces stays one argument.
         mciSendString("status """ & FileName & """ mode", Temp, CType(Len(Temp), UInteger), 0)
         ' Text is cut at the null character, and the result is upper-cased for comparison.
-        Temp = Left(Temp, InStr(1, Temp, vbNullChar) - 1)
+        ' An alias that is not open gets no answer, so the text then has no null character at all.
+        Temp = Left(Temp, InStr(1, Temp & vbNullChar, vbNullChar) - 1)
         GetSoundStatus = UCase(Temp)
     End Function
 

@@ -398,7 +398,7 @@ Label1:
             updatetmp = dbDataSet.Tables(0).Rows(0).Item("lastupdate1").ToString
             updatedttmp = DtDTHyo(updatetmp)
 
-            LB1.Text = "Ver " & Format(verxxx / 100, "0.00") & "  (" & updatedttmp & ") へアップデートします"
+            LB1.Text = "Ver " & Format(verxxx / 100, "0.##") & "  (" & updatedttmp & ") へアップデートします"
 
 
         End If
