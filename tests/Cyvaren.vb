@@ -315,7 +315,6 @@ Public Class CyvarenMenu
     <Test>
     Public Sub OperationThatCannotBeSavedResetsTheSettingsOnce()
         Cyv.Kankyou()
-        Dim saved = Cyv.Rec()
         Using m As cyvaren.smenu = Cyv.Menu()
             Ui.Answer(Cyv.Dialog(Sub(x)
                                      Using Hold(Cyv.Beside("KANKYOU.REC"), 10)
@@ -324,7 +323,6 @@ Public Class CyvarenMenu
                                  End Sub))
             m.OperationItem.PerformClick()
         End Using
-        File.WriteAllLines(Cyv.Beside("KANKYOU.REC"), saved)
         Assert.That(Ui.Messages.Select(Function(x) x.Split("|"c)(0)), [Is].EqualTo({"エラー", "ほにまる", "エラー", "環境設定の初期化", "登録"}))
     End Sub
 

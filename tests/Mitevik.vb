@@ -355,21 +355,16 @@ Public Class MitevikMenu
 
     <Test>
     Public Sub EmoticonsThatCannotBeSavedResetTheSettingsOnce()
-        Dim saved = File.ReadAllText(Dir("HONIDATA.REC"))
         Dim faces = Dlg(Sub(d)
             CType(d, mitevik.kao_set).TXT05.Text = "(-_-)"
             Using Hold(Dir("HONIDATA.REC"), 10)
                 CType(d, mitevik.kao_set).CmdU.PerformClick()
             End Using
         End Sub)
-        Try
-            Using f As mitevik.cmenu = Ready(faces, DialogResult.Yes)
-                f.MN240.PerformClick()
-            End Using
-            Assert.That(Ui.Messages.Select(Function(m) m.Split("|"c)(0)), [Is].EqualTo({"確認", "エラー", "ほにまる", "エラー", "設定データの初期化"}))
-        Finally
-            File.WriteAllText(Dir("HONIDATA.REC"), saved)
-        End Try
+        Using f As mitevik.cmenu = Ready(faces, DialogResult.Yes)
+            f.MN240.PerformClick()
+        End Using
+        Assert.That(Ui.Messages.Select(Function(m) m.Split("|"c)(0)), [Is].EqualTo({"確認", "エラー", "ほにまる", "エラー", "設定データの初期化"}))
     End Sub
 
     <Test>
@@ -480,7 +475,6 @@ Public Class MitevikMenu
     <Test>
     Public Sub IdRegistrationThatCannotBeSavedResetsTheSettingsOnce()
         Dim id = Bound()
-        Dim saved = File.ReadAllText(Dir("KANKYOU.REC"))
         Dim mail = Dlg(Sub(d)
             CType(d, mitevik.id_set).TXT6.Text = "me@example.com"
             Using Hold(Dir("KANKYOU.REC"), 10)
@@ -493,7 +487,6 @@ Public Class MitevikMenu
             End Using
             Assert.That(Ui.Messages.Select(Function(m) m.Split("|"c)(0)), [Is].EqualTo({"通信結果", "エラー", "ほにまる", "エラー", "環境設定の初期化", "登録"}))
         Finally
-            File.WriteAllText(Dir("KANKYOU.REC"), saved)
             Exec("giveid", "UPDATE userdata SET mailaddress=NULL WHERE userid=@id", "@id", id)
         End Try
     End Sub

@@ -69,13 +69,30 @@ End Class
 Public Module Files
     ''' <summary>
     ''' Holds file open unshared, so that a program's save of it fails, until disposed or the seconds pass.
-    ''' Mono empties the file before it finds it shared, so the test puts the text back.
+    ''' Mono empties the file before it finds it shared, so disposing also puts its bytes back.
     ''' </summary>
     Public Function Hold(file As String, seconds As Integer) As IDisposable
-        Dim s As New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.None)
-        Threading.Tasks.Task.Delay(seconds * 1000).ContinueWith(Sub(t) s.Dispose())
-        Return s
+        Return New Held(file, seconds)
     End Function
+
+    Private NotInheritable Class Held
+        Implements IDisposable
+        Private ReadOnly file As String
+        Private ReadOnly bytes As Byte()
+        Private ReadOnly stream As FileStream
+
+        Public Sub New(file As String, seconds As Integer)
+            Me.file = file
+            bytes = IO.File.ReadAllBytes(file)
+            stream = New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.None)
+            Threading.Tasks.Task.Delay(seconds * 1000).ContinueWith(Sub(t) stream.Dispose())
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            stream.Dispose()
+            IO.File.WriteAllBytes(file, bytes)
+        End Sub
+    End Class
 End Module
 
 ''' <summary>
