@@ -133,9 +133,7 @@ ERR_PT:
         fs.Close()
         '書込考え方（員数が多い）
 
-        Dim ConnectString As String
         Dim sqlQuery As String
-        ConnectString = ConnectMojiA
 
         sqlQuery = "UPDATE usersystem SET dlsystem2= @pic"   'データ中にSystemDataを書いたのは（書込時に隣のimgデータに書く為の警告）
 
@@ -166,9 +164,7 @@ ERR_PT:
         fs.Close()
         '書込考え方（員数が多い）
 
-        Dim ConnectString As String
         Dim sqlQuery As String
-        ConnectString = ConnectMojiA
 
         sqlQuery = "UPDATE usersystem SET helpdoc2= @pic"   'データ中にSystemDataを書いたのは（書込時に隣のimgデータに書く為の警告）
 
@@ -281,12 +277,10 @@ ERR_PT:
     End Sub
 
     Public Function VersionCheck() As Boolean            'バージョン確認（FormEvent）
-        Dim msg As Boolean
         VersionCheck = False
 
 
         Dim Connection As New SqlConnection()
-        Dim DirectoryMojix As String
         Dim ConnectMojix As String
         Dim CmdText As String
         Dim Command As SqlCommand
@@ -295,9 +289,7 @@ ERR_PT:
         Dim maruversion2 As Short
         Dim lastupdate2 As String
         Dim lastupdate22 As String
-        Dim mvs As String
         Dim vup As String
-        DirectoryMojix = My.Application.Info.DirectoryPath + "\cyvaren.exe"
         ConnectMojix = ConnectMojiA
         Connection.ConnectionString = ConnectMojix
         CmdText = "SELECT maruversion2,lastupdate2 FROM usersystem"
