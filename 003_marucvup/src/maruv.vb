@@ -136,8 +136,6 @@ Label1:
         bufFile.Read(mByteDelStyle, 0, mByteDelStyle.Length)
         bufFile.Close()
 
-        Dim s_conection As String
-        s_conection = ConnectMojiA
         Dim sql_items As String
         sql_items = "UPDATE usersystem SET dlsystem1= @pic"
 
@@ -161,8 +159,6 @@ Label1:
         bufFile.Read(mByteDelStyle, 0, mByteDelStyle.Length)
         bufFile.Close()
 
-        Dim s_conection As String
-        s_conection = ConnectMojiA
         Dim sql_items As String
         sql_items = "UPDATE usersystem SET helpdoc1= @pic"
 
@@ -178,12 +174,7 @@ Label1:
 
     Public Function DnLoad_sys() As Boolean
         Dim Retx As Long
-        Dim buf As String
-        Dim flgs As String
-        Dim updatemojix As String
-        Dim updatedttmx As String
         Dim systemss As Boolean
-        Dim docss As Boolean
 
         Dim dbConnection As SqlConnection
         dbConnection = New SqlConnection
@@ -254,11 +245,6 @@ Label1:
 
     Public Function DnLoad_doc() As Boolean
         Dim Retx As Long
-        Dim buf As String
-        Dim flgs As String
-        Dim updatemojix As String
-        Dim updatedttmx As String
-        Dim systemss As Boolean
         Dim docss As Boolean
 
 
@@ -351,9 +337,6 @@ Label1:
 
     Public Function VersionCheck() As Boolean
         Dim flgx As Boolean
-        Dim Retx As Long
-        Dim buf As String
-        Dim fl As String
         Dim updatetmp As String
         Dim updatedttmp As String
         Dim verxxx As Short
