@@ -124,10 +124,10 @@ ERR_PT:
         Dim fs As New FileStream(Str_SFD, FileMode.Open, FileAccess.Read)
 
         'FileStreamから読込む変数を作成する
-        Dim Date_bin As Byte() = New Byte(fs.Length - 1) {}
+        Dim Data_bin As Byte() = New Byte(fs.Length - 1) {}
 
         '変数にファイル情報を入れる 
-        fs.Read(Date_bin, 0, Date_bin.Length)
+        fs.Read(Data_bin, 0, Data_bin.Length)
 
         'ファイルを閉じる
         fs.Close()
@@ -139,7 +139,7 @@ ERR_PT:
 
         Using conn As New SqlConnection(ConnectMojiA)
             Dim cmd As SqlCommand = New SqlCommand(sqlQuery, conn)
-            cmd.Parameters.Add("@pic", SqlDbType.Binary, Date_bin.Length).Value = Date_bin
+            cmd.Parameters.Add("@pic", SqlDbType.Binary, Data_bin.Length).Value = Data_bin
             conn.Open()
             cmd.ExecuteNonQuery()
         End Using
@@ -155,10 +155,10 @@ ERR_PT:
         Dim fs As New FileStream(Str_SFD, FileMode.Open, FileAccess.Read)
 
         'FileStreamから読込む変数を作成する
-        Dim Date_bin As Byte() = New Byte(fs.Length - 1) {}
+        Dim Data_bin As Byte() = New Byte(fs.Length - 1) {}
 
         '変数にファイル情報を入れる 
-        fs.Read(Date_bin, 0, Date_bin.Length)
+        fs.Read(Data_bin, 0, Data_bin.Length)
 
         'ファイルを閉じる
         fs.Close()
@@ -170,7 +170,7 @@ ERR_PT:
 
         Using conn As New SqlConnection(ConnectMojiA)
             Dim cmd As SqlCommand = New SqlCommand(sqlQuery, conn)
-            cmd.Parameters.Add("@pic", SqlDbType.Binary, Date_bin.Length).Value = Date_bin
+            cmd.Parameters.Add("@pic", SqlDbType.Binary, Data_bin.Length).Value = Data_bin
             conn.Open()
             cmd.ExecuteNonQuery()
         End Using

@@ -132,8 +132,8 @@ Label1:
         Dim bufFile As FileStream
         bufFile = New FileStream(flname, FileMode.Open, FileAccess.Read)
 
-        Dim mByteDelStyle(bufFile.Length - 1) As Byte
-        bufFile.Read(mByteDelStyle, 0, mByteDelStyle.Length)
+        Dim Data_bin(bufFile.Length - 1) As Byte
+        bufFile.Read(Data_bin, 0, Data_bin.Length)
         bufFile.Close()
 
         Dim sql_items As String
@@ -143,7 +143,7 @@ Label1:
         Using con As New SqlConnection(ConnectMojiA)
             Dim sc As New SqlCommand(sql_items, con)
             'Binary型のParameterを追加し値を設定します。
-            sc.Parameters.Add("@pic", SqlDbType.Binary, mByteDelStyle.Length).Value = mByteDelStyle
+            sc.Parameters.Add("@pic", SqlDbType.Binary, Data_bin.Length).Value = Data_bin
             con.Open()
             sc.ExecuteNonQuery()
         End Using
@@ -155,8 +155,8 @@ Label1:
         Dim bufFile As FileStream
         bufFile = New FileStream(flname, FileMode.Open, FileAccess.Read)
 
-        Dim mByteDelStyle(bufFile.Length - 1) As Byte
-        bufFile.Read(mByteDelStyle, 0, mByteDelStyle.Length)
+        Dim Data_bin(bufFile.Length - 1) As Byte
+        bufFile.Read(Data_bin, 0, Data_bin.Length)
         bufFile.Close()
 
         Dim sql_items As String
@@ -166,7 +166,7 @@ Label1:
         Using con As New SqlConnection(ConnectMojiA)
             Dim sc As New SqlCommand(sql_items, con)
             'Binary型のParameterを追加し値を設定します。
-            sc.Parameters.Add("@pic", SqlDbType.Binary, mByteDelStyle.Length).Value = mByteDelStyle
+            sc.Parameters.Add("@pic", SqlDbType.Binary, Data_bin.Length).Value = Data_bin
             con.Open()
             sc.ExecuteNonQuery()
         End Using
