@@ -480,14 +480,14 @@ ER999:
 #End Region
 #Region "<<顔文字>>"
     '顔文字 マウス移動
-    Private Sub LHB2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LBH2.MouseMove
+    Private Sub LBH2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LBH2.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Dim P As New Point(e.X - KaoMsPt1.X + sender.location.x, e.Y - KaoMsPt1.Y + sender.location.y)
             sender.location = P
         End If
     End Sub
     '顔文字 マウスダウン
-    Private Sub LHB2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LBH2.MouseDown
+    Private Sub LBH2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LBH2.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' Keeps the grab point inside the label. The 3D border marks the drag and is reset to
             ' a single line on mouse up.
@@ -498,7 +498,7 @@ ER999:
         End If
     End Sub
     '顔文字 マウスアップ
-    Private Sub LHB2_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LBH2.MouseUp
+    Private Sub LBH2_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LBH2.MouseUp
         Me.Cursor = Cursors.Default
         LBH2.BorderStyle = BorderStyle.FixedSingle
         ' Converts the dropped preview position back to real coordinates before sending command
