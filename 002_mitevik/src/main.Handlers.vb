@@ -196,7 +196,7 @@ Partial Public Class main
     '------------------------------------------------------------------------------
     Private Sub NiniTxt_KeyDown(sender As Object, e As KeyEventArgs) Handles NiniTxt.KeyDown
         ' waHaiDICif.exe  対応
-        If e.KeyCode = 13 Then    '13の時はリターンキーのみ
+        If e.KeyCode = Keys.Enter Then    '13の時はリターンキーのみ
             If String.IsNullOrEmpty(NiniTxt.Text) = True Then
             Else
                 TalkT = NiniTxt.Text

@@ -189,7 +189,7 @@ Partial Public Class main
             Case 0
                 F1 = MsgBox("ほにまる(操られ)が待機中のままです。" & vbCrLf & "無視しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "状態")
                 ' 6 is the Yes result of MsgBox, so any other answer closes the form.
-                If F1 <> 6 Then
+                If F1 <> MsgBoxResult.Yes Then
                     Me.Close()
                     Exit Sub
                 End If
@@ -198,7 +198,7 @@ Partial Public Class main
 
             Case Else
                 F1 = MsgBox("ほにまる(操られ)がすでに起動中または正常終了していません。" & vbCrLf & "ほにまる(操られ)を再起動してから操作してください。" & vbCrLf & "無視しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "状態")
-                If F1 <> 6 Then
+                If F1 <> MsgBoxResult.Yes Then
                     Me.Close()
                     Exit Sub
                 End If
@@ -686,7 +686,7 @@ Partial Public Class main
         SdCnn.Dispose()
         Exit Function
 ErrHnd:
-        intMSG = MsgBox("通信が途切れました。(Data Read)", 48, "NetWork Err")
+        intMSG = MsgBox("通信が途切れました。(Data Read)", MsgBoxStyle.Exclamation, "NetWork Err")
     End Function
     ''' <summary>
     ''' Positions go through XXchg and YYchg, and sizes go through ZahyouCh, before being placed on
