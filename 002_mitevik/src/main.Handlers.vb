@@ -44,8 +44,8 @@ Partial Public Class main
                 ' MouseMove, so it is the whole drag distance. A drag from Left 100 to 130 moves
                 ' the bubble, emoticon and symbol by 30 as well. These linked items get no range
                 ' check of their own.
-                Dim wk1X As Short = CShort(RChaXX - RPreChaXX)
-                Dim wk1Y As Short = CShort(RChaYY - RPreChaYY)
+                Dim wk1X As Short = RChaXX - RPreChaXX
+                Dim wk1Y As Short = RChaYY - RPreChaYY
                 '吹き出し
                 LBH1.Left += wk1X
                 LBH1.Top += wk1Y
