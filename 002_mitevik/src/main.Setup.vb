@@ -427,11 +427,8 @@ Partial Public Class main
     Private Sub PicBB_MouseClick(sender As Object, e As MouseEventArgs)
         Dim idx As Integer
         Dim rt As Boolean
-        Dim mouX, mouY As Integer
 
         idx = CtrlArr.GetIndex(sender, PicBB)
-        mouX = Cursor.Position.X
-        mouY = Cursor.Position.Y
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
 
@@ -475,11 +472,8 @@ Partial Public Class main
     Private Sub Ltt_MouseClick(sender As Object, e As MouseEventArgs)
         Dim idx As Integer
         Dim rt As Boolean
-        Dim mouX, mouY As Integer
 
         idx = CtrlArr.GetIndex(sender, Ltt)
-        mouX = Cursor.Position.X
-        mouY = Cursor.Position.Y
         If e.Button = Windows.Forms.MouseButtons.Left Then
 
             TalkNo = idx
@@ -499,11 +493,8 @@ Partial Public Class main
     Private Sub Lxx_MouseClick(sender As Object, e As MouseEventArgs)
         Dim idx As Integer
         Dim rt As Boolean
-        Dim mouX, mouY As Integer
 
         idx = CtrlArr.GetIndex(sender, Lxx)
-        mouX = Cursor.Position.X
-        mouY = Cursor.Position.Y
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
             KaoNo = idx
