@@ -44,8 +44,8 @@ Partial Public Class main
                 ' MouseMove, so it is the whole drag distance. A drag from Left 100 to 130 moves
                 ' the bubble, emoticon and symbol by 30 as well. These linked items get no range
                 ' check of their own.
-                Dim wk1X As Short = CShort(RChaXX - RPreChaXX)
-                Dim wk1Y As Short = CShort(RChaYY - RPreChaYY)
+                Dim wk1X As Short = RChaXX - RPreChaXX
+                Dim wk1Y As Short = RChaYY - RPreChaYY
                 '吹き出し
                 LBH1.Left += wk1X
                 LBH1.Top += wk1Y
@@ -196,7 +196,7 @@ Partial Public Class main
     '------------------------------------------------------------------------------
     Private Sub NiniTxt_KeyDown(sender As Object, e As KeyEventArgs) Handles NiniTxt.KeyDown
         ' waHaiDICif.exe  対応
-        If e.KeyCode = 13 Then    '13の時はリターンキーのみ
+        If e.KeyCode = Keys.Enter Then    '13の時はリターンキーのみ
             If String.IsNullOrEmpty(NiniTxt.Text) = True Then
             Else
                 TalkT = NiniTxt.Text

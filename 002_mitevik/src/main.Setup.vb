@@ -189,7 +189,7 @@ Partial Public Class main
             Case 0
                 F1 = MsgBox("ほにまる(操られ)が待機中のままです。" & vbCrLf & "無視しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "状態")
                 ' 6 is the Yes result of MsgBox, so any other answer closes the form.
-                If F1 <> 6 Then
+                If F1 <> MsgBoxResult.Yes Then
                     Me.Close()
                     Exit Sub
                 End If
@@ -198,7 +198,7 @@ Partial Public Class main
 
             Case Else
                 F1 = MsgBox("ほにまる(操られ)がすでに起動中または正常終了していません。" & vbCrLf & "ほにまる(操られ)を再起動してから操作してください。" & vbCrLf & "無視しますか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "状態")
-                If F1 <> 6 Then
+                If F1 <> MsgBoxResult.Yes Then
                     Me.Close()
                     Exit Sub
                 End If
@@ -427,11 +427,8 @@ Partial Public Class main
     Private Sub PicBB_MouseClick(sender As Object, e As MouseEventArgs)
         Dim idx As Integer
         Dim rt As Boolean
-        Dim mouX, mouY As Integer
 
         idx = CtrlArr.GetIndex(sender, PicBB)
-        mouX = Cursor.Position.X
-        mouY = Cursor.Position.Y
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
 
@@ -475,11 +472,8 @@ Partial Public Class main
     Private Sub Ltt_MouseClick(sender As Object, e As MouseEventArgs)
         Dim idx As Integer
         Dim rt As Boolean
-        Dim mouX, mouY As Integer
 
         idx = CtrlArr.GetIndex(sender, Ltt)
-        mouX = Cursor.Position.X
-        mouY = Cursor.Position.Y
         If e.Button = Windows.Forms.MouseButtons.Left Then
 
             TalkNo = idx
@@ -499,11 +493,8 @@ Partial Public Class main
     Private Sub Lxx_MouseClick(sender As Object, e As MouseEventArgs)
         Dim idx As Integer
         Dim rt As Boolean
-        Dim mouX, mouY As Integer
 
         idx = CtrlArr.GetIndex(sender, Lxx)
-        mouX = Cursor.Position.X
-        mouY = Cursor.Position.Y
 
         If e.Button = Windows.Forms.MouseButtons.Left Then
             KaoNo = idx
@@ -686,7 +677,7 @@ Partial Public Class main
         SdCnn.Dispose()
         Exit Function
 ErrHnd:
-        intMSG = MsgBox("通信が途切れました。(Data Read)", 48, "NetWork Err")
+        intMSG = MsgBox("通信が途切れました。(Data Read)", MsgBoxStyle.Exclamation, "NetWork Err")
     End Function
     ''' <summary>
     ''' Positions go through XXchg and YYchg, and sizes go through ZahyouCh, before being placed on
