@@ -39,8 +39,8 @@ Public Class KaoForm
         Application.DoEvents()
         '
         '位置を指定
-        Me.Left = CShort(MainXX + FaceLeft)
-        Me.Top = CShort(MainYY + FaceTop)
+        Me.Left = MainXX + FaceLeft
+        Me.Top = MainYY + FaceTop
         ' KaoLabel is AutoSize, so its size already follows the new text and font. The form is
         ' fitted to it.
         Me.Height = KaoLabel.Height + 1
@@ -59,7 +59,7 @@ Public Class KaoForm
             Randomize()
             ' Random top within the main height. For example, MainHeight 600 and a height of 49
             ' give Top 0..550.
-            Top = CInt(Int((Rnd() * (CShort(MainHeight - MEHH7)))))
+            Top = CInt(Int((Rnd() * (MainHeight - MEHH7))))
             ' The face starts at GameWidth and moves left.
             Left = GameWidth
             KaoSlideTimer.Enabled = True

@@ -16,9 +16,9 @@ Public Class ManForm
         Application.DoEvents()
         '
         '位置を指定
-        Me.Left = CShort(MainXX + ManLeft)
-        ' CShort throws if the sum is outside -32768..32767.
-        Me.Top = CShort(MainYY + ManTop)
+        Me.Left = MainXX + ManLeft
+        ' The Short sum throws if it is outside -32768..32767.
+        Me.Top = MainYY + ManTop
         ' One pixel larger than the picture so it fits inside the form.
         Me.Width = ManWidth + 1
         Me.Height = ManHeight + 1
