@@ -370,7 +370,7 @@ Module connectmain
             T2 = "アップデートしますか？"
             L0 = MsgBox(T1 + vbCrLf + T2, vbYesNo + vbInformation, "バージョン確認")
             ' 6 is the Yes button, so True means a newer version exists and the user accepted it.
-            If L0 = 6 Then
+            If L0 = vbYes Then
                 VersionCheck = True
             End If
         Else

@@ -2,7 +2,7 @@ Public Class init_set
     Private Sub CmdU_Click(sender As Object, e As EventArgs) Handles CmdU.Click
         Dim OKNG As Int64 = MsgBox("データ定を出荷時に戻します。" & vbCrLf & "よろしいですか？", vbYesNo + vbInformation, "確認")
         ' MsgBox returns 6 for Yes; any other answer leaves the settings unchanged.
-        If OKNG <> 6 Then Exit Sub
+        If OKNG <> vbYes Then Exit Sub
         KanriInit()
         OKNG = MsgBox("設定を出荷時に戻しました。" & vbCrLf & "再度、立ち上げてください。", vbYesNo + vbInformation, "処理結果")
         ' The program exits right after the reset, as the message asks for a restart.
