@@ -345,7 +345,7 @@ Module connectmain
     End Sub
     Public Function VersionCheck() As Boolean
         VersionCheck = False
-        Dim L0 As Long, KouzaNo As String, T1 As String, T2 As String, W11 As Integer, updatetm As String, uptmZ As String
+        Dim L0 As Long, T1 As String, T2 As String, W11 As Integer, updatetm As String, uptmZ As String
 
         '----------(ＩＤデーターのＩＤ確認）
         Dim conMain As New System.Data.SqlClient.SqlConnection
