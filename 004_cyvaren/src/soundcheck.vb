@@ -8,7 +8,7 @@ Public Class soundcheck
     ''' </summary>
     Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As UInt32, ByVal hwndCallback As Int32) As Integer
 
-    Private Sub Soundtest_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub soundcheck_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 
