@@ -164,7 +164,7 @@ Public Class CyvarenMenu
     Public Sub OpeningReadsTheSettingsAndScreenAndRefusesStartuser()
         Cyv.Kankyou(user:="startuser", first:=True)
         Using m As cyvaren.smenu = Cyv.Menu()
-            Assert.That({cyvaren.maru_s_main.GameWidth, cyvaren.maru_s_main.GameHeight},
+            Assert.That({cyvaren.maru_s_main.ScreenWidth, cyvaren.maru_s_main.ScreenHeight},
                         [Is].EqualTo({Screen.PrimaryScreen.Bounds.Width, Screen.PrimaryScreen.Bounds.Height}))
             Assert.That({cyvaren.maru_s_main.ipadd1, cyvaren.maru_s_main.ipadd4, cyvaren.maru_s_main.ReadTime}, [Is].EqualTo({127, 1, 5}))
             Assert.That(Cyv.Rec()(10), [Is].EqualTo("#FALSE#"), "FirstLoad saved")

@@ -60,8 +60,8 @@ Public Class KaoForm
             ' Random top within the main height. For example, MainHeight 600 and a height of 49
             ' give Top 0..550.
             Top = CInt(Int((Rnd() * (MainHeight - MEHH7))))
-            ' The face starts at GameWidth and moves left.
-            Left = GameWidth
+            ' The face starts at ScreenWidth and moves left.
+            Left = ScreenWidth
             KaoSlideTimer.Enabled = True
         End If
         'into

@@ -14,7 +14,7 @@ Public Class main
         Dim r As DataRow
         DLDataRead()
         '舞台は画面全体
-        MainXX = 0 : MainYY = 0 : MainWidth = GameWidth : MainHeight = GameHeight
+        MainXX = 0 : MainYY = 0 : MainWidth = ScreenWidth : MainHeight = ScreenHeight
         SetBounds(MainXX, MainYY, MainWidth, MainHeight)
         '透過色を指定
         BackColor = FromArgb(0, 0, 1)
@@ -29,7 +29,7 @@ Public Class main
         ' 操り側が読む大きさを書き戻す (manww/manhh は漫符の100%の大きさ)
         SgSql("UPDATE usersg SET mainxx=@mainxx,mainyy=@mainyy,mainww=@mainww,mainhh=@mainhh,gamww=@gamww,gamhh=@gamhh," &
               "chaww=@chaww,chahh=@chahh,manww=@manww,manhh=@manhh WHERE userid=@userid",
-              "@mainxx", MainXX, "@mainyy", MainYY, "@mainww", MainWidth, "@mainhh", MainHeight, "@gamww", GameWidth, "@gamhh", GameHeight,
+              "@mainxx", MainXX, "@mainyy", MainYY, "@mainww", MainWidth, "@mainhh", MainHeight, "@gamww", ScreenWidth, "@gamhh", ScreenHeight,
               "@chaww", ChaPicture.Width, "@chahh", ChaPicture.Height, "@manww", r("manww"), "@manhh", r("manhh"))
         ServerCmdOk(777)
         CmdTimer.Interval = ReadTime * 100

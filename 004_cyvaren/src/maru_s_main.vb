@@ -8,7 +8,7 @@ Module maru_s_main
     Declare Function timeGetTime Lib "winmm.dll" Alias "timeGetTime" () As UInteger
     Dim nStart As Long, nEnd As Long, FcEnd As Boolean
 
-    Public GameWidth As Short, GameHeight As Short
+    Public ScreenWidth As Short, ScreenHeight As Short
 
     Public RLuser As Boolean
     Public NowVersion As Short

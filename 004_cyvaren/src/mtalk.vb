@@ -34,7 +34,7 @@ Public Class mtalk
             ' The random top keeps the caption inside the main height; MainHeight 600 and MEHH7 50
             ' give 0 to 549.
             Me.Top = MainYY + Int(Rnd() * (MainHeight - MEHH7))
-            Me.Left = GameWidth
+            Me.Left = ScreenWidth
             SlideTimer.Enabled = True
         End If
 

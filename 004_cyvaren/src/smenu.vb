@@ -45,8 +45,8 @@ Public Class smenu
     Private Sub smenu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim rtn As Long
         ' GetSystemMetrics 0 and 1 give the primary screen's width and height in pixels.
-        GameWidth = GetSystemMetrics(0)
-        GameHeight = GetSystemMetrics(1)
+        ScreenWidth = GetSystemMetrics(0)
+        ScreenHeight = GetSystemMetrics(1)
         ' RLuser stays False until the server check in Shown succeeds. Until then Start and Data
         ' are refused.
         RLuser = False
