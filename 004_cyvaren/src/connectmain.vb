@@ -345,7 +345,7 @@ Module connectmain
     End Sub
     Public Function VersionCheck() As Boolean
         VersionCheck = False
-        Dim L0 As Long, KouzaNo As String, T1 As String, T2 As String, W11 As Integer, updatetm As String, uptmZ As String
+        Dim L0 As Long, T1 As String, T2 As String, W11 As Integer, updatetm As String, uptmZ As String
 
         '----------(ＩＤデーターのＩＤ確認）
         Dim conMain As New System.Data.SqlClient.SqlConnection
@@ -370,7 +370,7 @@ Module connectmain
             T2 = "アップデートしますか？"
             L0 = MsgBox(T1 + vbCrLf + T2, vbYesNo + vbInformation, "バージョン確認")
             ' 6 is the Yes button, so True means a newer version exists and the user accepted it.
-            If L0 = 6 Then
+            If L0 = vbYes Then
                 VersionCheck = True
             End If
         Else
