@@ -102,7 +102,7 @@ pre_main:
     ''' <summary>
     ''' フォームLOAD
     ''' </summary>
-    Private Sub smenu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub cmenu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         DataSetNew = True
 
