@@ -29,7 +29,7 @@ Public Class kao_set
         For i3 = 1 To 32
             AddHandler Txtx(i3).Enter, AddressOf Txtx_Enter
             ' Leave, as Validating comes only after the next box's Enter and would take its highlight.
-            AddHandler Txtx(i3).Leave, AddressOf Txtx_Validating
+            AddHandler Txtx(i3).Leave, AddressOf Txtx_Leave
             AddHandler Txtx(i3).KeyDown, AddressOf Txtx_KeyDown
         Next i3
 
@@ -44,12 +44,12 @@ Public Class kao_set
         Call maru_c_main.HoniDataRead()
 
         '現在のデータを表示
-        Call Del_data()
+        Call DataHyo()
 
     End Sub
 
     'データ表示
-    Private Sub Del_data()
+    Private Sub DataHyo()
         Dim i As Integer
         For i = 1 To 32
             ' KaoTxt is zero-based, so box i shows entry i - 1.
@@ -107,7 +107,7 @@ Public Class kao_set
 
     End Sub
 
-    Private Sub Txtx_Validating(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Txtx_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim TextY As Integer
         Dim i As Short
 
