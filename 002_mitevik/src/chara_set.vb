@@ -60,8 +60,6 @@ Public Class chara_set
         PIC99.Size = PIC99.PreferredSize
         LB13.Text = "横 : " & CStr(PIC99.Width) & " dot"
         LB14.Text = "縦 : " & CStr(PIC99.Height) & " dot"
-        Dim ImgW As Long = PIC99.Width
-        Dim ImgH As Long = PIC99.Height
     End Sub
 
     Private Sub GamFileSel()

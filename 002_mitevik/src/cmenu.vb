@@ -475,7 +475,6 @@ Line_ERR:
         LB3.Visible = True
         Application.DoEvents()
 
-        Dim uret As Short
         '操られ側のＩＤチェックを実行する
         If UserCode = "startuser" Then
             '   起動時の１回限りの処理を行う  2023.2.13

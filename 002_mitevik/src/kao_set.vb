@@ -127,7 +127,6 @@ Public Class kao_set
     Private Sub CmdU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdU.Click
         Dim rtn As Long
         Dim i As Integer
-        Dim cnt As Integer
 
         On Error GoTo Err_cmdU
 
@@ -137,7 +136,6 @@ Public Class kao_set
         If rtn <> vbYes Then Exit Sub
 
         '各定義値を管理データと同じ値に変換
-        cnt = 0
         For i = 1 To 32
             ' Edits reach KaoTxt only after Yes. Answering No leaves the stored values untouched.
             maru_c_main.KaoTxt(i - 1) = Txtx(i).Text

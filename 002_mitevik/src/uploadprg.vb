@@ -99,9 +99,6 @@ Module uploadprg
         Dim ssqls07 As String
         Dim ssqls08 As String
         Dim ssqls09 As String
-        Dim UA As Short
-        Dim UB As Short
-        Dim UC As Long
         Dim SndVolUse1 As Byte
         Dim PCSndVolUse1 As Byte
         Dim PCSndSpeedUse1 As Byte
@@ -161,8 +158,6 @@ Module uploadprg
         Dim bin(CInt(stream.Length - 1)) As Byte
         stream.Read(bin, 0, bin.Length)
         stream.Close()
-        Dim connectionString As String
-        connectionString = ConnectMojiB
         Dim sSQLs As String
         ' This only updates an existing row. If no row matches the user and slot number, nothing
         ' is written and no error is raised. The slot number is an Integer, so it goes into the
@@ -181,8 +176,6 @@ Module uploadprg
     End Function
     Private Function UpLoad_chara_no(N1 As Integer) As Boolean
         Dim E_Flag As Boolean
-        Dim E1 As Byte
-        E1 = 0
         E_Flag = False
         Dim sSQLs As String
         ' A missing file gets a fixed four-byte placeholder and guse=0, while gtype keeps its old
@@ -204,7 +197,6 @@ Module uploadprg
         Dim bin(CInt(stream.Length - 1)) As Byte
         stream.Read(bin, 0, bin.Length)
         stream.Close()
-        Dim connectionString As String
         Dim sSQLs As String
         sSQLs = "UPDATE usergam SET gdata= @pic,guse=1,gtext=@gtext WHERE userid = @userid AND gnumber=" & N1
         Using Sqlconb As New SqlConnection(ConnectMojiB)
@@ -220,8 +212,6 @@ Module uploadprg
     End Function
     Private Function UpLoad_Talk_no(D2 As String, N1 As Integer) As Boolean
         Dim E_Flag As Boolean
-        Dim E1 As Byte
-        E1 = 0
         E_Flag = False
         Dim sSQLs As String
         ' The talk text is stored even when there is no voice file, so the slot keeps its text but

@@ -180,7 +180,6 @@ Public Class voice_on
 
     Private Sub CmdC_Click(sender As Object, e As EventArgs) Handles CmdC.Click
         '音量設定画面呼出し
-        Dim ShellPath As String = "\windows\system32\sndvol.exe"
         Dim ShelldatPath As String = "\windows\system32\CONTROL.EXE mmsys.cpl,,1"
         Dim Errestr As String
         Dim Errestr1 As String
