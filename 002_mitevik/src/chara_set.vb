@@ -73,7 +73,7 @@ Public Class chara_set
             ' The limit is 1,000,000 bytes; 1,234,567 bytes is shown as "1.23".
             If lngLen > 1000000 Then
                 Dim Rstr As Short = MsgBox("1MBバイト以上の画像は設定できません。" & vbCrLf & "[ " & Format(lngLen / 1000000, "0.##") & " MB ]" _
-                                           , 0 + 48, "サイズ制限")
+                                           , MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "サイズ制限")
                 Exit Sub
             End If
             UseFNM(Gindex) = OFD.FileName
@@ -88,8 +88,8 @@ Public Class chara_set
         Dim Rstr As Short
         On Error GoTo Koekigaetyo_err
 
-        Rstr = MsgBox("設定を登録しますか？", 4 + 32, "確認")
-        If Rstr <> 6 Then Exit Sub
+        Rstr = MsgBox("設定を登録しますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "確認")
+        If Rstr <> vbYes Then Exit Sub
 
         ' 0 saves into the PFNM arrays and any other value into the MFNM arrays, matching the
         ' source chosen in Load.
@@ -124,12 +124,12 @@ Public Class chara_set
         End If
         ' Runs only after all sixteen entries have been copied.
         HoniDataSet()
-        Rstr = MsgBox("登録しました！", 0 + 64, "画像")
+        Rstr = MsgBox("登録しました！", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "画像")
         Me.Close()
         Exit Sub
 
 Koekigaetyo_err:
-        Rstr = MsgBox("登録時エラー！ " & vbCrLf & Err.Description, 2 + 48, "エラー")
+        Rstr = MsgBox("登録時エラー！ " & vbCrLf & Err.Description, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Exclamation, "エラー")
 
     End Sub
 
@@ -137,11 +137,11 @@ Koekigaetyo_err:
         '選択されたレコードを消す
         Dim Rstr As Short
         If Gindex = -99 Then
-            Rstr = MsgBox("画像が選択されていません！", 0 + 64, "未選択")
+            Rstr = MsgBox("画像が選択されていません！", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "未選択")
             Exit Sub
         Else
-            Rstr = MsgBox("NO-" & CStr(Gindex + 1) & "の画像をクリアしますか？", 4 + 64, "確認")
-            If Rstr <> 6 Then Exit Sub
+            Rstr = MsgBox("NO-" & CStr(Gindex + 1) & "の画像をクリアしますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
+            If Rstr <> vbYes Then Exit Sub
         End If
         UseFNM(Gindex) = ""
         PicBk(Gindex).Image = Nothing
@@ -150,8 +150,8 @@ Koekigaetyo_err:
     Private Sub CmdClr2_Click(sender As Object, e As EventArgs) Handles CmdClr2.Click
         'すべて消す
         Dim Rstr As Short
-        Rstr = MsgBox("すべての画像をクリアしますか？", 4 + 64, "確認")
-        If Rstr <> 6 Then Exit Sub
+        Rstr = MsgBox("すべての画像をクリアしますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
+        If Rstr <> vbYes Then Exit Sub
         For I As Short = 0 To 15
             UseFNM(I) = ""
             PicBk(I).Image = Nothing

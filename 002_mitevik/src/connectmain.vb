@@ -93,7 +93,7 @@ Module connectmain
         Exit Sub
 
 ErrHandler:
-        rtn = MsgBox("IDが不正または通信ができません。", 48, "NetWorkErr")
+        rtn = MsgBox("IDが不正または通信ができません。", MsgBoxStyle.Exclamation, "NetWorkErr")
 
     End Sub
 
@@ -417,7 +417,7 @@ label1:
         Exit Function
 
 ErrHandler:
-        rtn = MsgBox("通信が途切れました。(Version Check)", 48, "NetWork Err")
+        rtn = MsgBox("通信が途切れました。(Version Check)", MsgBoxStyle.Exclamation, "NetWork Err")
         Connect.Close()
         Connect.Dispose()
 

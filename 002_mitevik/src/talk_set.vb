@@ -73,8 +73,8 @@ Public Class talk_set
 
     Private Sub CmdClr_Click(sender As Object, e As EventArgs) Handles CmdClr.Click
         Dim Rstr As Short
-        Rstr = MsgBox("№" & CStr(S_IK) & "の音声ファイルをクリアしますか？", 4 + 64, "確認")
-        If Rstr <> 6 Then Exit Sub
+        Rstr = MsgBox("№" & CStr(S_IK) & "の音声ファイルをクリアしますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
+        If Rstr <> vbYes Then Exit Sub
         UseFNM(S_IK) = ""
         Fnmx(S_IK).Text = ""
     End Sub
