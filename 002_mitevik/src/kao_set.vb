@@ -35,7 +35,7 @@ Public Class kao_set
 
         S_IK = 1
         ' Box 1 starts highlighted because no Enter event has fired yet.
-        Txtx(1).BackColor = System.Drawing.ColorTranslator.FromWin32(16777200)
+        Txtx(1).BackColor = System.Drawing.Color.Azure
 
         '管理データの読込
         Call maru_c_main.KanriRead()
@@ -71,9 +71,9 @@ Public Class kao_set
 
         '背景色の消去
         For i = 1 To 32
-            Txtx(i).BackColor = System.Drawing.ColorTranslator.FromWin32(16777215)
+            Txtx(i).BackColor = System.Drawing.Color.White
         Next i
-        Txtx(TextY).BackColor = System.Drawing.ColorTranslator.FromWin32(16777200)
+        Txtx(TextY).BackColor = System.Drawing.Color.Azure
 
         S_IK = TextY
 
@@ -116,9 +116,9 @@ Public Class kao_set
 
         '背景色の消去
         For i = 1 To 32
-            Txtx(i).BackColor = System.Drawing.ColorTranslator.FromWin32(16777215)
+            Txtx(i).BackColor = System.Drawing.Color.White
         Next i
-        Txtx(TextY).BackColor = System.Drawing.ColorTranslator.FromWin32(16777200)
+        Txtx(TextY).BackColor = System.Drawing.Color.Azure
 
         S_IK = TextY
 

@@ -35,9 +35,9 @@ Public Class talk_set
 
     Private Sub SelRow(ByVal IK As Integer)
         For i As Integer = 1 To 16
-            Txtx(i).BackColor = ColorTranslator.FromWin32(16777215)
+            Txtx(i).BackColor = Color.White
         Next
-        Txtx(IK).BackColor = ColorTranslator.FromWin32(16777200)
+        Txtx(IK).BackColor = Color.Azure
         S_IK = IK
     End Sub
 

@@ -18,7 +18,7 @@ Public Class voice_set
         '
         HoniDataRead()
         HonidataHyo()
-        DUPX(1).BackColor = ColorTranslator.FromWin32(16777200)
+        DUPX(1).BackColor = Color.Azure
         LB1.Text = "トーク音声 №" & VoiceNo
         LB2.Text = "テキスト [" & VoiceTXT & "]"
         LB3.Text = "ファイル [" & VoiceFLName & "]"
@@ -46,9 +46,9 @@ Public Class voice_set
         Dim IK As Integer = CtrlArr.GetIndex(sender, DUPX)
         VoiceIK = CByte(IK)
         For J As Integer = 1 To 9
-            DUPX(J).BackColor = ColorTranslator.FromWin32(16777215)
+            DUPX(J).BackColor = Color.White
         Next
-        DUPX(IK).BackColor = ColorTranslator.FromWin32(16777200)
+        DUPX(IK).BackColor = Color.Azure
     End Sub
 
     Private Sub DUPD3_QueryContinueDrag(sender As Object, e As QueryContinueDragEventArgs) Handles DUPD3.QueryContinueDrag
