@@ -33,7 +33,7 @@ Public Class voice_lv
         voicedo.mciSendString(Cmnd, Ret_C, CType(0, UInteger), 0)
 
         'ファイル保存
-        Cmnd = "save file " + Chr(34) + V2 + Chr(34)
+        Cmnd = "save file " + ControlChars.Quote + V2 + ControlChars.Quote
         Ret_C = ""
         ' Save must come after stop and before close, because closing the new device discards the
         ' unsaved recording.
