@@ -29,13 +29,13 @@ Public Class kao_set
         For i3 = 1 To 32
             AddHandler Txtx(i3).Enter, AddressOf Txtx_Enter
             ' Leave, as Validating comes only after the next box's Enter and would take its highlight.
-            AddHandler Txtx(i3).Leave, AddressOf Txtx_Validating
+            AddHandler Txtx(i3).Leave, AddressOf Txtx_Leave
             AddHandler Txtx(i3).KeyDown, AddressOf Txtx_KeyDown
         Next i3
 
         S_IK = 1
         ' Box 1 starts highlighted because no Enter event has fired yet.
-        Txtx(1).BackColor = System.Drawing.ColorTranslator.FromWin32(16777200)
+        Txtx(1).BackColor = System.Drawing.Color.Azure
 
         '管理データの読込
         Call maru_c_main.KanriRead()
@@ -44,12 +44,12 @@ Public Class kao_set
         Call maru_c_main.HoniDataRead()
 
         '現在のデータを表示
-        Call Del_data()
+        Call DataHyo()
 
     End Sub
 
     'データ表示
-    Private Sub Del_data()
+    Private Sub DataHyo()
         Dim i As Integer
         For i = 1 To 32
             ' KaoTxt is zero-based, so box i shows entry i - 1.
@@ -71,9 +71,9 @@ Public Class kao_set
 
         '背景色の消去
         For i = 1 To 32
-            Txtx(i).BackColor = System.Drawing.ColorTranslator.FromWin32(16777215)
+            Txtx(i).BackColor = System.Drawing.Color.White
         Next i
-        Txtx(TextY).BackColor = System.Drawing.ColorTranslator.FromWin32(16777200)
+        Txtx(TextY).BackColor = System.Drawing.Color.Azure
 
         S_IK = TextY
 
@@ -107,7 +107,7 @@ Public Class kao_set
 
     End Sub
 
-    Private Sub Txtx_Validating(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Txtx_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim TextY As Integer
         Dim i As Short
 
@@ -116,9 +116,9 @@ Public Class kao_set
 
         '背景色の消去
         For i = 1 To 32
-            Txtx(i).BackColor = System.Drawing.ColorTranslator.FromWin32(16777215)
+            Txtx(i).BackColor = System.Drawing.Color.White
         Next i
-        Txtx(TextY).BackColor = System.Drawing.ColorTranslator.FromWin32(16777200)
+        Txtx(TextY).BackColor = System.Drawing.Color.Azure
 
         S_IK = TextY
 
@@ -127,7 +127,6 @@ Public Class kao_set
     Private Sub CmdU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdU.Click
         Dim rtn As Long
         Dim i As Integer
-        Dim cnt As Integer
 
         On Error GoTo Err_cmdU
 
@@ -137,7 +136,6 @@ Public Class kao_set
         If rtn <> vbYes Then Exit Sub
 
         '各定義値を管理データと同じ値に変換
-        cnt = 0
         For i = 1 To 32
             ' Edits reach KaoTxt only after Yes. Answering No leaves the stored values untouched.
             maru_c_main.KaoTxt(i - 1) = Txtx(i).Text

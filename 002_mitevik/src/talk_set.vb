@@ -35,9 +35,9 @@ Public Class talk_set
 
     Private Sub SelRow(ByVal IK As Integer)
         For i As Integer = 1 To 16
-            Txtx(i).BackColor = ColorTranslator.FromWin32(16777215)
+            Txtx(i).BackColor = Color.White
         Next
-        Txtx(IK).BackColor = ColorTranslator.FromWin32(16777200)
+        Txtx(IK).BackColor = Color.Azure
         S_IK = IK
     End Sub
 
@@ -73,8 +73,8 @@ Public Class talk_set
 
     Private Sub CmdClr_Click(sender As Object, e As EventArgs) Handles CmdClr.Click
         Dim Rstr As Short
-        Rstr = MsgBox("№" & CStr(S_IK) & "の音声ファイルをクリアしますか？", 4 + 64, "確認")
-        If Rstr <> 6 Then Exit Sub
+        Rstr = MsgBox("№" & CStr(S_IK) & "の音声ファイルをクリアしますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "確認")
+        If Rstr <> vbYes Then Exit Sub
         UseFNM(S_IK) = ""
         Fnmx(S_IK).Text = ""
     End Sub
