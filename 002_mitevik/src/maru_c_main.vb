@@ -703,7 +703,7 @@ ER:
         shortcut.Arguments = ""
         shortcut.WorkingDirectory = Application.StartupPath
         shortcut.Hotkey = "Ctrl+Alt+Shift+F12"
-        shortcut.WindowStyle = IWshRuntimeLibrary.WindowStyle.wsNormalFocus
+        shortcut.WindowStyle = IWshRuntimeLibrary.WshWindowStyle.WshNormalFocus
         shortcut.Description = "テストのアプリケーション"
         ' ",0" selects the first icon in the running executable. The target is mitevik.exe in the
         ' application folder.

@@ -270,7 +270,7 @@ ERROR_RTN:
         'ショートカットキーを指定する (Ctrl+Alt+Shift+F12とする)
         lnk.Hotkey = "Ctrl+Alt+Shift+F12"
         '実行ウィンドウのスタイルを指定する (通常のウィンドウ)
-        lnk.WindowStyle = 1 'デフォルト
+        lnk.WindowStyle = WshWindowStyle.WshNormalFocus 'デフォルト
         'コメントを指定する
         lnk.Description = "テストのアプリケーション"
         'アイコンファイルとインデックスを指定する

@@ -3,13 +3,8 @@
 ' fields that were set to the shortcut's path as plain text lines "Name=Value".
 Namespace IWshRuntimeLibrary
 
-    Public Enum WindowStyle
-        wsHide = 0
-        wsNormalFocus = 1
-        wsMinimizedFocus = 2
-        wsMaximizedFocus = 3
-        wsNormalNoFocus = 4
-        wsMinimizedNoFocus = 6
+    Public Enum WshWindowStyle
+        WshNormalFocus = 1
     End Enum
 
     Public Interface IWshShortcut
