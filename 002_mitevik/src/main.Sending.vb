@@ -50,8 +50,6 @@ Partial Public Class main
         ' or restarted since the last send (StartFlg cleared): nothing more is sent.
         If ii = -999 Or (Started And Not StartFlg) Then Exit Function
 
-        Dim LE As Long
-
         Dim sq1 As String = ""
         Select Case c1
             Case 10  'キャラ位置移動時

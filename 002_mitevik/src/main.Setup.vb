@@ -96,9 +96,8 @@ Partial Public Class main
     End Sub
 
     Private Sub main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim F1, F2 As Long
+        Dim F1 As Long
         Dim RC As Short
-        Dim RW As Short, rt As Boolean
 
         StartFlg = False
 
@@ -108,7 +107,6 @@ Partial Public Class main
         Call ConnectSet()
 
         Dim i As Integer
-        Dim ii As Integer
         Dim msg As String
 
         ' Me.Controls(name) only searches direct children of the form. A control that is missing
